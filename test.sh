@@ -1,0 +1,20 @@
+#!/usr/bin/env bash
+# Builds every part into bin/ and runs all tests there (bin/ is the programs' Application.StartupPath)
+# under Mono, with a display from Xvfb and a data folder of their own.
+set -o pipefail
+cd "$(dirname "$0")"
+dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
+export MONO_IOMAP=all
+export XDG_CONFIG_HOME="$(mktemp -d)"
+cd bin
+xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Tests.dll -noappdomain -parallel none "$@" 2>&1 | tee ../test.log
+status=${PIPESTATUS[0]}
+line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" ../test.log | tail -1)
+if [ -n "$line" ]; then
+  read -r total errors failed skipped < <(echo "$line" | sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/')
+  echo "$((total - errors - failed - skipped)) passed, $((failed + errors)) failed, $skipped skipped"
+else
+  echo "0 passed, 1 failed"
+  status=1
+fi
+exit $status
