@@ -6,10 +6,10 @@ cd "$(dirname "$0")"
 dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 export MONO_IOMAP=all
 export XDG_CONFIG_HOME="$(mktemp -d)"
-cd bin
-xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Tests.dll -noappdomain -parallel none "$@" 2>&1 | tee ../test.log
+cd "${BinDir:-bin}"
+xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Tests.dll -noappdomain -parallel none "$@" 2>&1 | tee "$OLDPWD/test.log"
 status=${PIPESTATUS[0]}
-line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" ../test.log | tail -1)
+line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$OLDPWD/test.log" | tail -1)
 if [ -n "$line" ]; then
   read -r total errors failed skipped < <(echo "$line" | sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/')
   echo "$((total - errors - failed - skipped)) passed, $((failed + errors)) failed, $skipped skipped"
