@@ -6,6 +6,8 @@ cd "$(dirname "$0")"
 dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 export MONO_IOMAP=all
 export XDG_CONFIG_HOME="$(mktemp -d)"
+# The update server stand-in's port: Mono reads http_proxy once, at the first web request.
+export http_proxy="http://127.0.0.1:$(python3 -c 'import socket; s=socket.socket(); s.bind(("127.0.0.1", 0)); print(s.getsockname()[1])')"
 cd "${BinDir:-bin}"
 xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Tests.dll -noappdomain -parallel none "$@" 2>&1 | tee "$OLDPWD/test.log"
 status=${PIPESTATUS[0]}
