@@ -544,8 +544,6 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByRef lParam As Object) As Integer
-
 
     ''' <summary>
     ''' Resets every item to black on white. An empty list is left unchanged.

@@ -268,7 +268,7 @@ ErrHandle:
         For i = 1 To Len(appName) - 0
             acc = acc + Val(Asc(Mid(appName, i, 1)))
         Next
-        seedNumber = Int(Math.Pow(Day(Today) & Month(Today) & Year(Today) & Hour(Today) & Minute(Today) & Second(Today), 1 / 5))
+        seedNumber = Int(Math.Pow(DateAndTime.Day(Today) & Month(Today) & Year(Today) & Hour(Today) & Minute(Today) & Second(Today), 1 / 5))
         For i = 0 To Int(seedNumber + Minute(Today) & Second(Today))
             Rnd()
         Next
