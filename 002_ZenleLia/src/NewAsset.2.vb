@@ -72,7 +72,7 @@ Partial Public Class NewAsset
             End Try
         Next
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'save
         saveNewAsset()
         Form1.TreeView1.Nodes.Clear()
@@ -105,7 +105,7 @@ Partial Public Class NewAsset
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim msg As String : Dim stl As MsgBoxStyle : Dim response As Integer
 
         msg = "Are you sure you want to Cancel?"            ' Define message.
@@ -123,7 +123,7 @@ Partial Public Class NewAsset
     End Sub
 
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim msg As String : Dim stl As MsgBoxStyle : Dim response As Integer
 
         msg = "Are you sure you want to Cancel?"            ' Define message.
@@ -362,7 +362,7 @@ skip:
         e.Effect = DragDropEffects.Move
 
     End Sub
-    Private Sub TreeView1_NodeMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
+    Private Sub TreeView1_NodeMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
 
         strNode = e.Node.Text
         TextBox1.Text = e.Node.Text

@@ -58,7 +58,7 @@ Partial Public Class NewAsset
         Try
             ' Only the first acquired image is used; if none comes back, pictures(0) throws and
             ' the message is shown.
-            Dim pictures As List(Of Bitmap) = retriever.RetriveImages(WIA_Scripting_Library.ImageSelectionMode.SingleImage)
+            Dim pictures As List(Of Bitmap) = retriever.RetriveImages(WIA_Scripting_Library.ImageSelectionMode.One)
             Dim height1 = 224
             Dim width = 224
             picturebox.Image = pictures(0)
@@ -480,7 +480,7 @@ Partial Public Class NewAsset
         End Try
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         ' After saving, the main form's tree is rebuilt and its first root node is expanded to
         ' show the new item.
         saveNewAsset()

@@ -6,9 +6,9 @@ Partial Public Class NewAsset
     Inherits System.Windows.Forms.Form
 
     Private sConn As String
-    Private conn As OleDb.OleDbConnection
-    Private cmd As OleDb.OleDbCommand
-    Private da As OleDb.OleDbDataAdapter
+    Private conn As New OleDb.OleDbConnection
+    Private cmd As New OleDb.OleDbCommand
+    Private da As New OleDb.OleDbDataAdapter
 
     Friend WithEvents txtAssetname As TextBox
     Friend WithEvents cmbCategory As ComboBox

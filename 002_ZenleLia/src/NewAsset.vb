@@ -54,7 +54,7 @@ Partial Public Class NewAsset
     Friend WithEvents Button13 As System.Windows.Forms.Button
     Friend WithEvents Button14 As System.Windows.Forms.Button
 
-    Private Sub NewAsset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewAsset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set before filltreeview, because the Locations and Trash folder paths are built from
         ' userfolder.
         My.Settings.userfolder = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData

@@ -352,8 +352,6 @@ Partial Public Class options
     Private transsize As Integer
     Private icchar As String
 
-    Delegate Sub SetTextCallback(ByVal sender As AlexPilotti.FTPS.Client.FTPSClient, ByVal action As AlexPilotti.FTPS.Client.ETransferActions, ByVal localObjectName As String, ByVal remoteObjectName As String, ByVal fileTransmittedBytes As ULong, ByVal fileTransferSize As ULong?, ByRef cancel As Boolean)
-
     Private Sub TransferCallback(ByVal sender As AlexPilotti.FTPS.Client.FTPSClient, ByVal action As AlexPilotti.FTPS.Client.ETransferActions, ByVal localObjectName As String, ByVal remoteObjectName As String, ByVal fileTransmittedBytes As ULong, ByVal fileTransferSize As ULong?, ByRef cancel As Boolean)
         If Me.ProgressBar1.InvokeRequired Then
             Dim d As New SetTextCallback(AddressOf TransferCallback)

@@ -1,0 +1,53 @@
+Public Class addeditlogin
+
+    ''' <summary>
+    ''' My.Settings.uservar tells what options opened this window for: "add" inserts a users row
+    ''' with the next id (as FirstRun.createUser does), "edit" renames the user options.user and sets
+    ''' its password. The options user list is then reloaded.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If userid.Text = "" Then
+            Return
+        End If
+        Dim conn As New OleDb.OleDbConnection
+        Dim cmd As New OleDb.OleDbCommand
+        conn.ConnectionString = My.Settings.assetsdbConnectionString
+        cmd.Connection = conn
+        cmd.CommandType = CommandType.Text
+        If My.Settings.uservar = "add" Then
+            Dim da As New OleDb.OleDbDataAdapter
+            Dim users As New DataTable
+            cmd.CommandText = "select * from users"
+            da.SelectCommand = cmd
+            da.Fill(users)
+            cmd.CommandText = "insert into users values (?, ?, ?, '', '')"
+            cmd.Parameters.AddWithValue("@id", CStr(users.Rows.Count + 1))
+            cmd.Parameters.AddWithValue("@userid", userid.Text)
+            cmd.Parameters.AddWithValue("@password", password.Text)
+        Else
+            cmd.CommandText = "update users set username = ?, [password] = ? where username = ?"
+            cmd.Parameters.AddWithValue("@userid", userid.Text)
+            cmd.Parameters.AddWithValue("@password", password.Text)
+            cmd.Parameters.AddWithValue("@user", options.user)
+        End If
+        conn.Open()
+        cmd.ExecuteNonQuery()
+        conn.Close()
+        options.loadusers()
+        Me.Close()
+    End Sub
+
+    Private Sub userid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles userid.TextChanged
+        If userid.Text.Contains("'") Then
+            userid.Text = userid.Text.Replace("'", "`")
+        End If
+        userid.SelectionStart = userid.TextLength
+    End Sub
+
+    Private Sub password_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles password.TextChanged
+        If password.Text.Contains("'") Then
+            password.Text = password.Text.Replace("'", "`")
+        End If
+        password.SelectionStart = password.TextLength
+    End Sub
+End Class
