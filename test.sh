@@ -1,11 +1,11 @@
 #!/usr/bin/env bash
 # Builds every part into bin/ and runs all tests there (bin/ is the programs' Application.StartupPath)
-# under Mono, with a display from Xvfb and a data folder of their own.
+# under Mono, with a display from Xvfb and data and settings folders of their own.
 set -o pipefail
 cd "$(dirname "$0")"
 dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 export MONO_IOMAP=all
-export XDG_CONFIG_HOME="$(mktemp -d)"
+export XDG_CONFIG_HOME="$(mktemp -d)" XDG_DATA_HOME="$(mktemp -d)"
 # The update server stand-in's port: Mono reads http_proxy once, at the first web request.
 export http_proxy="http://127.0.0.1:$(python3 -c 'import socket; s=socket.socket(); s.bind(("127.0.0.1", 0)); print(s.getsockname()[1])')"
 cd "${BinDir:-bin}"

@@ -328,7 +328,7 @@ Partial Class Form1
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ViewToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.ReportsToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
-        Me.MenuStrip1.Size = New System.Drawing.Size(1184, 24)
+        Me.MenuStrip1.Size = New System.Drawing.Size(1100, 24)
         Me.MenuStrip1.TabIndex = 0
         Me.MenuStrip1.Text = "MenuStrip1"
         '
@@ -471,10 +471,9 @@ Partial Class Form1
         'ToolStrip1
         '
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton3, Me.ToolStripButton16, Me.ToolStripButton2, Me.ToolStripSeparator3, Me.ToolStripButton5, Me.ToolStripButton7, Me.ToolStripButton6, Me.ToolStripSeparator2, Me.ToolStripButton12, Me.ToolStripButton13, Me.ToolStripSeparator5, Me.ToolStripButton11, Me.ToolStripSeparator6, Me.ToolStripButton15})
-        Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(20, 20)
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.Size = New System.Drawing.Size(1184, 27)
+        Me.ToolStrip1.Size = New System.Drawing.Size(1100, 27)
         Me.ToolStrip1.TabIndex = 1
         Me.ToolStrip1.Text = "ToolStrip1"
         '
@@ -593,7 +592,7 @@ Partial Class Form1
         Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.ToolStripButton14, Me.ToolStripSeparator11, Me.ToolStripButton9, Me.ToolStripButton10, Me.ToolStripDropDownButton1, Me.ToolStripSeparator4, Me.ToolStripSplitButton1, Me.ToolStripButton4, Me.ToolStripButton8})
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 51)
         Me.ToolStrip2.Name = "ToolStrip2"
-        Me.ToolStrip2.Size = New System.Drawing.Size(1184, 25)
+        Me.ToolStrip2.Size = New System.Drawing.Size(1100, 25)
         Me.ToolStrip2.TabIndex = 2
         Me.ToolStrip2.Text = "ToolStrip2"
         '
@@ -920,7 +919,7 @@ Partial Class Form1
         Me.PictureBox3.Dock = System.Windows.Forms.DockStyle.Top
         Me.PictureBox3.Location = New System.Drawing.Point(0, 76)
         Me.PictureBox3.Name = "PictureBox3"
-        Me.PictureBox3.Size = New System.Drawing.Size(1184, 36)
+        Me.PictureBox3.Size = New System.Drawing.Size(1100, 36)
         Me.PictureBox3.TabIndex = 3
         Me.PictureBox3.TabStop = False
         '
@@ -941,7 +940,7 @@ Partial Class Form1
         Me.Label11.AutoSize = True
         Me.Label11.BackColor = System.Drawing.Color.SteelBlue
         Me.Label11.ForeColor = System.Drawing.Color.White
-        Me.Label11.Location = New System.Drawing.Point(1100, 88)
+        Me.Label11.Location = New System.Drawing.Point(1016, 88)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(46, 13)
         Me.Label11.TabIndex = 5
@@ -955,10 +954,12 @@ Partial Class Form1
         Me.TabControl1.Controls.Add(Me.TabPage3)
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControl1.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TabControl1.ItemSize = New System.Drawing.Size(110, 26)
         Me.TabControl1.Location = New System.Drawing.Point(0, 112)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.SelectedIndex = 0
-        Me.TabControl1.Size = New System.Drawing.Size(1184, 649)
+        Me.TabControl1.Size = New System.Drawing.Size(1100, 588)
+        Me.TabControl1.SizeMode = System.Windows.Forms.TabSizeMode.Fixed
         Me.TabControl1.TabIndex = 6
         '
         'TabPage1
@@ -969,7 +970,7 @@ Partial Class Form1
         Me.TabPage1.Location = New System.Drawing.Point(4, 25)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage1.Size = New System.Drawing.Size(1176, 620)
+        Me.TabPage1.Size = New System.Drawing.Size(1092, 554)
         Me.TabPage1.TabIndex = 0
         Me.TabPage1.Text = "Start Page"
         Me.TabPage1.UseVisualStyleBackColor = True
@@ -982,7 +983,7 @@ Partial Class Form1
         Me.Panel4.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel4.Location = New System.Drawing.Point(3, 3)
         Me.Panel4.Name = "Panel4"
-        Me.Panel4.Size = New System.Drawing.Size(1170, 80)
+        Me.Panel4.Size = New System.Drawing.Size(1086, 80)
         Me.Panel4.TabIndex = 0
         '
         'Label75
@@ -1011,9 +1012,9 @@ Partial Class Form1
         Me.Panel3.Controls.Add(Me.Label6)
         Me.Panel3.BackColor = System.Drawing.Color.White
         Me.Panel3.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.Panel3.Location = New System.Drawing.Point(3, 557)
+        Me.Panel3.Location = New System.Drawing.Point(3, 491)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(1170, 60)
+        Me.Panel3.Size = New System.Drawing.Size(1086, 60)
         Me.Panel3.TabIndex = 1
         '
         'Label6
@@ -1047,8 +1048,8 @@ Partial Class Form1
         '
         Me.SplitContainer4.Panel2.Controls.Add(Me.Panel2)
         Me.SplitContainer4.Name = "SplitContainer4"
-        Me.SplitContainer4.Size = New System.Drawing.Size(1170, 474)
-        Me.SplitContainer4.SplitterDistance = 585
+        Me.SplitContainer4.Size = New System.Drawing.Size(1086, 408)
+        Me.SplitContainer4.SplitterDistance = 540
         Me.SplitContainer4.TabIndex = 2
         '
         'Panel1
@@ -1070,7 +1071,7 @@ Partial Class Form1
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(585, 474)
+        Me.Panel1.Size = New System.Drawing.Size(540, 408)
         Me.Panel1.TabIndex = 0
         '
         'Label3
@@ -1216,7 +1217,7 @@ Partial Class Form1
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel2.Location = New System.Drawing.Point(0, 0)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(581, 474)
+        Me.Panel2.Size = New System.Drawing.Size(542, 408)
         Me.Panel2.TabIndex = 0
         '
         'Label8
@@ -1290,7 +1291,7 @@ Partial Class Form1
         Me.TabPage2.Location = New System.Drawing.Point(4, 25)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage2.Size = New System.Drawing.Size(1176, 620)
+        Me.TabPage2.Size = New System.Drawing.Size(1092, 554)
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "Assets"
         Me.TabPage2.UseVisualStyleBackColor = True
@@ -1315,7 +1316,7 @@ Partial Class Form1
         Me.SplitContainer1.Name = "SplitContainer1"
         Me.SplitContainer1.Orientation = System.Windows.Forms.Orientation.Horizontal
         Me.SplitContainer1.Panel1MinSize = 220
-        Me.SplitContainer1.Size = New System.Drawing.Size(1170, 614)
+        Me.SplitContainer1.Size = New System.Drawing.Size(1086, 548)
         Me.SplitContainer1.SplitterDistance = 260
         Me.SplitContainer1.TabIndex = 0
         '
@@ -1333,12 +1334,13 @@ Partial Class Form1
         '
         Me.SplitContainer2.Panel2.Controls.Add(Me.DataGridView1)
         Me.SplitContainer2.Name = "SplitContainer2"
-        Me.SplitContainer2.Size = New System.Drawing.Size(1170, 260)
+        Me.SplitContainer2.Size = New System.Drawing.Size(1086, 260)
         Me.SplitContainer2.SplitterDistance = 260
         Me.SplitContainer2.TabIndex = 0
         '
         'Button1
         '
+        Me.Button1.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button1.Location = New System.Drawing.Point(1, 234)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(150, 23)
@@ -1372,7 +1374,7 @@ Partial Class Form1
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.ReadOnly = True
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DataGridView1.Size = New System.Drawing.Size(906, 260)
+        Me.DataGridView1.Size = New System.Drawing.Size(822, 260)
         Me.DataGridView1.TabIndex = 0
         '
         'Label45
@@ -1382,7 +1384,7 @@ Partial Class Form1
         Me.Label45.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Label45.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label45.ForeColor = System.Drawing.Color.DodgerBlue
-        Me.Label45.Location = New System.Drawing.Point(675, 40)
+        Me.Label45.Location = New System.Drawing.Point(605, 40)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(81, 16)
         Me.Label45.TabIndex = 3
@@ -1393,7 +1395,7 @@ Partial Class Form1
         Me.PictureBox11.BackColor = System.Drawing.Color.Transparent
         Me.PictureBox11.Cursor = System.Windows.Forms.Cursors.Hand
         Me.PictureBox11.Image = Global.ZenleLia.My.Resources.Resources.rightarrow
-        Me.PictureBox11.Location = New System.Drawing.Point(1125, 8)
+        Me.PictureBox11.Location = New System.Drawing.Point(1041, 8)
         Me.PictureBox11.Name = "PictureBox11"
         Me.PictureBox11.Size = New System.Drawing.Size(20, 20)
         Me.PictureBox11.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1405,7 +1407,7 @@ Partial Class Form1
         Me.PictureBox10.BackColor = System.Drawing.Color.Transparent
         Me.PictureBox10.Cursor = System.Windows.Forms.Cursors.Hand
         Me.PictureBox10.Image = Global.ZenleLia.My.Resources.Resources.leftarrow
-        Me.PictureBox10.Location = New System.Drawing.Point(1100, 8)
+        Me.PictureBox10.Location = New System.Drawing.Point(1016, 8)
         Me.PictureBox10.Name = "PictureBox10"
         Me.PictureBox10.Size = New System.Drawing.Size(20, 20)
         Me.PictureBox10.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1429,14 +1431,14 @@ Partial Class Form1
         Me.PictureBox2.Dock = System.Windows.Forms.DockStyle.Top
         Me.PictureBox2.Location = New System.Drawing.Point(0, 0)
         Me.PictureBox2.Name = "PictureBox2"
-        Me.PictureBox2.Size = New System.Drawing.Size(1170, 62)
+        Me.PictureBox2.Size = New System.Drawing.Size(1086, 56)
         Me.PictureBox2.TabIndex = 4
         Me.PictureBox2.TabStop = False
         '
         'SplitContainer3
         '
         Me.SplitContainer3.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SplitContainer3.Location = New System.Drawing.Point(0, 62)
+        Me.SplitContainer3.Location = New System.Drawing.Point(0, 56)
         '
         'SplitContainer3.Panel1
         '
@@ -1446,8 +1448,8 @@ Partial Class Form1
         '
         Me.SplitContainer3.Panel2.Controls.Add(Me.ListView1)
         Me.SplitContainer3.Name = "SplitContainer3"
-        Me.SplitContainer3.Size = New System.Drawing.Size(1170, 288)
-        Me.SplitContainer3.SplitterDistance = 800
+        Me.SplitContainer3.Size = New System.Drawing.Size(1086, 228)
+        Me.SplitContainer3.SplitterDistance = 730
         Me.SplitContainer3.TabIndex = 5
         '
         'ListView1
@@ -1458,7 +1460,7 @@ Partial Class Form1
         Me.ListView1.Location = New System.Drawing.Point(0, 0)
         Me.ListView1.MultiSelect = False
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(366, 288)
+        Me.ListView1.Size = New System.Drawing.Size(352, 228)
         Me.ListView1.TabIndex = 0
         Me.ListView1.UseCompatibleStateImageBehavior = False
         '
@@ -1474,7 +1476,7 @@ Partial Class Form1
         Me.TabControl2.Location = New System.Drawing.Point(0, 0)
         Me.TabControl2.Name = "TabControl2"
         Me.TabControl2.SelectedIndex = 0
-        Me.TabControl2.Size = New System.Drawing.Size(800, 288)
+        Me.TabControl2.Size = New System.Drawing.Size(730, 228)
         Me.TabControl2.TabIndex = 0
         '
         'Label1
@@ -1570,7 +1572,7 @@ Partial Class Form1
         Me.GroupBox6.Controls.Add(Me.txtDescription)
         Me.GroupBox6.Location = New System.Drawing.Point(8, 146)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(262, 108)
+        Me.GroupBox6.Size = New System.Drawing.Size(262, 84)
         Me.GroupBox6.TabIndex = 10
         Me.GroupBox6.TabStop = False
         Me.GroupBox6.Text = "Description"
@@ -1584,7 +1586,7 @@ Partial Class Form1
         Me.txtDescription.Name = "txtDescription"
         Me.txtDescription.ReadOnly = True
         Me.txtDescription.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.txtDescription.Size = New System.Drawing.Size(256, 89)
+        Me.txtDescription.Size = New System.Drawing.Size(256, 65)
         Me.txtDescription.TabIndex = 0
         '
         'Label19
@@ -1832,7 +1834,7 @@ Partial Class Form1
         Me.TabPage5.Location = New System.Drawing.Point(4, 22)
         Me.TabPage5.Name = "TabPage5"
         Me.TabPage5.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage5.Size = New System.Drawing.Size(792, 262)
+        Me.TabPage5.Size = New System.Drawing.Size(722, 202)
         Me.TabPage5.TabIndex = 0
         Me.TabPage5.Text = "Details"
         Me.TabPage5.UseVisualStyleBackColor = True
@@ -2122,7 +2124,7 @@ Partial Class Form1
         Me.TabPage4.Location = New System.Drawing.Point(4, 22)
         Me.TabPage4.Name = "TabPage4"
         Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage4.Size = New System.Drawing.Size(792, 262)
+        Me.TabPage4.Size = New System.Drawing.Size(722, 202)
         Me.TabPage4.TabIndex = 1
         Me.TabPage4.Text = "Additional"
         Me.TabPage4.UseVisualStyleBackColor = True
@@ -2134,7 +2136,7 @@ Partial Class Form1
         Me.TabPage6.Location = New System.Drawing.Point(4, 22)
         Me.TabPage6.Name = "TabPage6"
         Me.TabPage6.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage6.Size = New System.Drawing.Size(792, 262)
+        Me.TabPage6.Size = New System.Drawing.Size(722, 202)
         Me.TabPage6.TabIndex = 2
         Me.TabPage6.Text = "Workbook"
         Me.TabPage6.UseVisualStyleBackColor = True
@@ -2150,7 +2152,7 @@ Partial Class Form1
         Me.DataGridView2.Name = "DataGridView2"
         Me.DataGridView2.ReadOnly = True
         Me.DataGridView2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DataGridView2.Size = New System.Drawing.Size(786, 256)
+        Me.DataGridView2.Size = New System.Drawing.Size(716, 196)
         Me.DataGridView2.TabIndex = 0
         '
         'TabPage8
@@ -2160,7 +2162,7 @@ Partial Class Form1
         Me.TabPage8.Location = New System.Drawing.Point(4, 22)
         Me.TabPage8.Name = "TabPage8"
         Me.TabPage8.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage8.Size = New System.Drawing.Size(792, 262)
+        Me.TabPage8.Size = New System.Drawing.Size(722, 202)
         Me.TabPage8.TabIndex = 3
         Me.TabPage8.Text = "Notes"
         Me.TabPage8.UseVisualStyleBackColor = True
@@ -2172,7 +2174,7 @@ Partial Class Form1
         Me.txtnotes.Location = New System.Drawing.Point(3, 3)
         Me.txtnotes.Name = "txtnotes"
         Me.txtnotes.ReadOnly = True
-        Me.txtnotes.Size = New System.Drawing.Size(786, 256)
+        Me.txtnotes.Size = New System.Drawing.Size(716, 196)
         Me.txtnotes.TabIndex = 0
         Me.txtnotes.Text = ""
         '
@@ -2183,7 +2185,7 @@ Partial Class Form1
         Me.TabPage10.Location = New System.Drawing.Point(4, 22)
         Me.TabPage10.Name = "TabPage10"
         Me.TabPage10.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage10.Size = New System.Drawing.Size(792, 262)
+        Me.TabPage10.Size = New System.Drawing.Size(722, 202)
         Me.TabPage10.TabIndex = 4
         Me.TabPage10.Text = "User Defined Fields"
         Me.TabPage10.UseVisualStyleBackColor = True
@@ -2199,7 +2201,7 @@ Partial Class Form1
         Me.DataGridView3.Name = "DataGridView3"
         Me.DataGridView3.ReadOnly = True
         Me.DataGridView3.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DataGridView3.Size = New System.Drawing.Size(786, 256)
+        Me.DataGridView3.Size = New System.Drawing.Size(716, 196)
         Me.DataGridView3.TabIndex = 0
         '
         'TabPage3
@@ -2209,7 +2211,7 @@ Partial Class Form1
         Me.TabPage3.Location = New System.Drawing.Point(4, 25)
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage3.Size = New System.Drawing.Size(1176, 620)
+        Me.TabPage3.Size = New System.Drawing.Size(1092, 554)
         Me.TabPage3.TabIndex = 2
         Me.TabPage3.Text = "Summary"
         Me.TabPage3.UseVisualStyleBackColor = True
@@ -2234,7 +2236,7 @@ Partial Class Form1
         Me.Panel5.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel5.Location = New System.Drawing.Point(3, 3)
         Me.Panel5.Name = "Panel5"
-        Me.Panel5.Size = New System.Drawing.Size(560, 614)
+        Me.Panel5.Size = New System.Drawing.Size(540, 548)
         Me.Panel5.TabIndex = 0
         '
         'PictureBox4
@@ -2400,9 +2402,9 @@ Partial Class Form1
         Me.GroupBox9.Controls.Add(Me.Label55)
         Me.GroupBox9.Controls.Add(Me.PictureBox1)
         Me.GroupBox9.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GroupBox9.Location = New System.Drawing.Point(580, 20)
+        Me.GroupBox9.Location = New System.Drawing.Point(550, 20)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(560, 260)
+        Me.GroupBox9.Size = New System.Drawing.Size(520, 260)
         Me.GroupBox9.TabIndex = 1
         Me.GroupBox9.TabStop = False
         Me.GroupBox9.Text = "Most Expensive Item"
@@ -2659,7 +2661,7 @@ Partial Class Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1184, 761)
+        Me.ClientSize = New System.Drawing.Size(1100, 700)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.lblTitle1)
         Me.Controls.Add(Me.TabControl1)

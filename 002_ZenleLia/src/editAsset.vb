@@ -47,6 +47,8 @@ Public Class editAsset
         addWorkbookTotals()
 
         strNode = asset.Rows(0).Item(11).ToString
+        ' Another window may have filled the tree of this window already, before it was shown.
+        TreeView1.Nodes.Clear()
         filltreeview()
         customlistviewicons()
         Button1.Enabled = False

@@ -192,6 +192,7 @@ ErrHandle:
     End Sub
 
     Private Sub login_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        RemoveHandler Shown, AddressOf login_Shown ' Shown comes once; Mono raises it again when firstrunSub shows the window
         firstrunSub()
     End Sub
 

@@ -53,6 +53,14 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        ' Mono saves a setting that was never read as empty: read each one before saving.
+        Protected Overrides Sub OnSettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs)
+            For Each setting As Global.System.Configuration.SettingsProperty In Me.Properties
+                Dim value As Object = Me(setting.Name)
+            Next
+            MyBase.OnSettingsSaving(sender, e)
+        End Sub
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
