@@ -8,6 +8,8 @@ cd "$(dirname "$0")"
 root=$PWD
 dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 export MONO_IOMAP=all
+# The task scheduler stand-in, found on PATH as Windows finds schtasks.exe.
+export PATH="$root/stubs/schtasks:$PATH"
 cd "${BinDir:-bin}"
 : > "$root/test.log"
 run() {

@@ -346,7 +346,7 @@ Public Class Form1
         End Try
         Try
 
-            My.Computer.FileSystem.CopyFile(My.Settings.localdatabaselocation, appdatapath & "\temp\assetsdb.mdb")
+            My.Computer.FileSystem.CopyFile(My.Settings.localdatabaselocation, appdatapath & "\temp\assetsdb.mdb", True)
         Catch ex As Exception
 
         End Try
