@@ -11,12 +11,13 @@ export MONO_IOMAP=all
 # The task scheduler stand-in, found on PATH as Windows finds schtasks.exe.
 export PATH="$root/stubs/schtasks:$PATH"
 cd "${BinDir:-bin}"
-: > "$root/test.log"
+log="$PWD/test.log"
+: > "$log"
 run() {
   export XDG_CONFIG_HOME="$(mktemp -d)" XDG_DATA_HOME="$(mktemp -d)" SCHTASKS_DIR="$(mktemp -d)"
   # The update server stand-in's port: Mono reads http_proxy once, at the first web request.
   export http_proxy="http://127.0.0.1:$(python3 -c 'import socket; s=socket.socket(); s.bind(("127.0.0.1", 0)); print(s.getsockname()[1])')"
-  xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Tests.dll -noappdomain -parallel none "$@" 2>&1 | tee -a "$root/test.log"
+  xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Tests.dll -noappdomain -parallel none "$@" 2>&1 | tee -a "$log"
 }
 status=0
 if [ $# -gt 0 ]; then
@@ -29,7 +30,7 @@ passed=0 failed=0 skipped=0 runs=0
 while read -r total errors fails skips; do
   runs=$((runs + 1))
   passed=$((passed + total - errors - fails - skips)); failed=$((failed + errors + fails)); skipped=$((skipped + skips))
-done < <(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$root/test.log" | sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/')
+done < <(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$log" | sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/')
 [ "$runs" -eq 0 ] && { failed=1; status=1; }
 echo "$passed passed, $failed failed, $skipped skipped"
 exit $status
