@@ -17,20 +17,19 @@ run() {
   export XDG_CONFIG_HOME="$(mktemp -d)" XDG_DATA_HOME="$(mktemp -d)" SCHTASKS_DIR="$(mktemp -d)"
   # The update server stand-in's port: Mono reads http_proxy once, at the first web request.
   export http_proxy="http://127.0.0.1:$(python3 -c 'import socket; s=socket.socket(); s.bind(("127.0.0.1", 0)); print(s.getsockname()[1])')"
-  xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Tests.dll -noappdomain -parallel none "$@" 2>&1 | tee -a "$log"
+  timeout -k 10 1500 xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Tests.dll -noappdomain -parallel none "$@" 2>&1 | tee -a "$log"
 }
-status=0
+# Mono may end the runner with an error while it cleans up after its summary, so the summaries decide.
 if [ $# -gt 0 ]; then
-  run "$@" || status=1
+  expected=1; run "$@"
 else
-  run -noclass Tests.StartTests || status=1
-  run -class Tests.StartTests || status=1
+  expected=2; run -noclass Tests.StartTests; run -class Tests.StartTests
 fi
 passed=0 failed=0 skipped=0 runs=0
 while read -r total errors fails skips; do
   runs=$((runs + 1))
   passed=$((passed + total - errors - fails - skips)); failed=$((failed + errors + fails)); skipped=$((skipped + skips))
 done < <(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$log" | sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/')
-[ "$runs" -eq 0 ] && { failed=1; status=1; }
+[ "$runs" -lt "$expected" ] && failed=$((failed + expected - runs))
 echo "$passed passed, $failed failed, $skipped skipped"
-exit $status
+[ "$failed" -eq 0 ]
