@@ -10,6 +10,15 @@ dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 export MONO_IOMAP=all
 # The task scheduler stand-in, found on PATH as Windows finds schtasks.exe.
 export PATH="$root/stubs/schtasks:$PATH"
+# The printer the reports print on: CUPS with cups-pdf's queue "PDF" as the default printer, which writes
+# each job as a PDF into ~/PDF. Mono reads the printers when a window with a PrintDocument is made, so this
+# comes before any test; Mono's printing draws a hundredth of an inch as a point, and US Legal paper holds
+# a whole report sheet.
+if ! lpstat -r | grep -q "scheduler is running"; then
+  cupsd -f & trap "kill $!" EXIT
+  for i in $(seq 50); do lpstat -r | grep -q "scheduler is running" && break; sleep 0.2; done
+fi
+lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -o PageSize=Legal 2>/dev/null && lpadmin -d PDF
 cd "${BinDir:-bin}"
 log="$PWD/test.log"
 : > "$log"

@@ -49,8 +49,8 @@ Friend Module ZenleLiaProgram
     ' The first run: images and backup folders, a user and its password twice, then Save.
     Public Sub FirstRun(ByVal name As String, ByVal pass As String, ByVal pass2 As String)
         Dim window As ZenleLia.FirstRun = Forms.FirstRun
-        ChooseFolder(window.Button1, window.FolderBrowserDialog1, Path.Combine(DataFolder(), "..", "images"))
-        ChooseFolder(window.Button2, window.FolderBrowserDialog1, Path.Combine(DataFolder(), "..", "backup"))
+        ChooseFolder(window.Button1, window.FolderBrowserDialog1, Path.GetFullPath(Path.Combine(DataFolder(), "..", "images")))
+        ChooseFolder(window.Button2, window.FolderBrowserDialog1, Path.GetFullPath(Path.Combine(DataFolder(), "..", "backup")))
         window.userid.Text = name
         window.password.Text = pass
         window.password2.Text = pass2

@@ -265,7 +265,7 @@ Partial Public Class Form1
             Try
                 ListView1.Items.AddRange(TempNode)
 
-                For i = 0 To 14
+                For i = 0 To 16
                     Try
                         ' Only items captioned "Blank" are removed. The first slot never gets that
                         ' caption on failure, and a real caption spelled "Blank" is removed too.

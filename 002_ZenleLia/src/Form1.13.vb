@@ -183,7 +183,7 @@ Partial Public Class Form1
         End Try
         Try
             Dim myImage3 As System.Drawing.Image
-            myImage3 = System.Drawing.Image.FromFile(My.Settings.imagesFolder & "\" & myRec.Tables("assets").Rows(0).Item(31).ToString)
+            myImage3 = System.Drawing.Image.FromFile(My.Settings.imagesFolder & "/" & myRec.Tables("assets").Rows(0).Item(31).ToString)
             Dim myBitmapI13 As New System.Drawing.Bitmap(myImage3)
             Dim resizedBmpI13 As New System.Drawing.Bitmap(100, 100)
             Dim myGraphicsI13 As Graphics = Graphics.FromImage(resizedBmpI13)
@@ -196,7 +196,7 @@ Partial Public Class Form1
         End Try
         Try
             Dim myImage3 As System.Drawing.Image
-            myImage3 = System.Drawing.Image.FromFile(My.Settings.imagesFolder & "\" & myRec.Tables("assets").Rows(0).Item(32).ToString)
+            myImage3 = System.Drawing.Image.FromFile(My.Settings.imagesFolder & "/" & myRec.Tables("assets").Rows(0).Item(32).ToString)
             Dim myBitmapI13 As New System.Drawing.Bitmap(myImage3)
             Dim resizedBmpI13 As New System.Drawing.Bitmap(100, 100)
             Dim myGraphicsI13 As Graphics = Graphics.FromImage(resizedBmpI13)
@@ -217,7 +217,7 @@ Partial Public Class Form1
         ' Twenty bands of 35 units run from y 300 to y 1000 (300 + 20 x 35), the bottom of the
         ' outer box. Even bands are shaded, so the Category row at y 310 is shaded and Location at
         ' 345 is not.
-        For x = 0 To 19
+        For x As Integer = 0 To 19
             e.Graphics.DrawLine(Pens.Silver, 20, positionr, 830, positionr)
             If rowcount Mod 2 = 0 Then
 

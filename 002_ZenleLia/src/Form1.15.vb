@@ -43,9 +43,9 @@ Partial Public Class Form1
 
             e.Graphics.DrawString("Images", New Font(fSM, FontStyle.Regular), Brushes.Black, 30, 120)
             Try
-                ' Columns 1, 12, 13, 14, 30 and 31 hold image file names relative to imagesFolder.
+                ' Columns 1, 13, 14, 15, 31 and 32 hold image file names relative to imagesFolder.
                 ' A missing or unreadable file throws and leaves that slot empty.
-                Dim img As Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(1).ToString)
+                Dim img As Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(1).ToString)
 
                 Dim b As Bitmap = New Bitmap(img)
                 Dim bmp As Bitmap = New Bitmap(100, 100)
@@ -64,7 +64,7 @@ Partial Public Class Form1
 
             End Try
             Try
-                Dim img1 As Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(12).ToString)
+                Dim img1 As Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(13).ToString)
 
                 Dim b1 As Bitmap = New Bitmap(img1)
                 Dim bmp1 As Bitmap = New Bitmap(100, 100)
@@ -78,7 +78,7 @@ Partial Public Class Form1
 
             End Try
             Try
-                Dim img2 As Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(13).ToString)
+                Dim img2 As Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(14).ToString)
 
                 Dim b2 As Bitmap = New Bitmap(img2)
                 Dim bmp2 As Bitmap = New Bitmap(100, 100)
@@ -92,7 +92,7 @@ Partial Public Class Form1
 
             End Try
             Try
-                Dim img3 As Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(14).ToString)
+                Dim img3 As Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(15).ToString)
 
                 Dim b3 As Bitmap = New Bitmap(img3)
                 Dim bmp3 As Bitmap = New Bitmap(100, 100)
@@ -106,7 +106,7 @@ Partial Public Class Form1
 
             End Try
             Try
-                Dim img4 As Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(30).ToString)
+                Dim img4 As Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(31).ToString)
 
                 Dim b4 As Bitmap = New Bitmap(img4)
                 Dim bmp4 As Bitmap = New Bitmap(100, 100)
@@ -120,7 +120,7 @@ Partial Public Class Form1
 
             End Try
             Try
-                Dim img5 As Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(31).ToString)
+                Dim img5 As Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(32).ToString)
 
                 Dim b5 As Bitmap = New Bitmap(img5)
                 Dim bmp5 As Bitmap = New Bitmap(100, 100)

@@ -157,6 +157,7 @@ Partial Public Class Form1
             Dim response As Net.WebResponse = CType(request.GetResponse(), Net.HttpWebResponse)
             Dim reader As StreamReader = New StreamReader(response.GetResponseStream())
             Dim UrlText As String = reader.ReadLine()
+            response.Close() ' frees the connection: unclosed, a third check waits for one until it times out
             'UrlText now contains the first line of the webUrl file
             Dim xmlversion As String = ""
             Try

@@ -101,7 +101,7 @@ Partial Public Class Form1
             Try
                 ' Photo file names are stored relative to My.Settings.imagesFolder. A missing or
                 ' unreadable file leaves only that slot empty.
-                Dim Img As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(1).ToString())
+                Dim Img As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(1).ToString())
                 Dim bmp As Bitmap = New Bitmap(Img)
                 Dim img2 As Bitmap = New Bitmap(100, 100)
                 Dim gr As Graphics = Graphics.FromImage(img2)
@@ -116,7 +116,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                Dim Img2 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(12).ToString())
+                Dim Img2 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(13).ToString())
                 Dim bmp2 As Bitmap = New Bitmap(Img2)
                 Dim img22 As Bitmap = New Bitmap(100, 100)
                 Dim gr2 As Graphics = Graphics.FromImage(img22)
@@ -126,7 +126,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                Dim Img3 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(13).ToString())
+                Dim Img3 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(14).ToString())
                 Dim bmp3 As Bitmap = New Bitmap(Img3)
                 Dim img23 As Bitmap = New Bitmap(100, 100)
                 Dim gr3 As Graphics = Graphics.FromImage(img23)
@@ -136,7 +136,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                Dim Img4 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(14).ToString())
+                Dim Img4 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(15).ToString())
                 Dim bmp4 As Bitmap = New Bitmap(Img4)
                 Dim img24 As Bitmap = New Bitmap(100, 100)
                 Dim gr4 As Graphics = Graphics.FromImage(img24)
@@ -146,7 +146,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                Dim Img5 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(30).ToString())
+                Dim Img5 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(31).ToString())
                 Dim bmp5 As Bitmap = New Bitmap(Img5)
                 Dim img25 As Bitmap = New Bitmap(100, 100)
                 Dim gr5 As Graphics = Graphics.FromImage(img25)
@@ -156,7 +156,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                Dim Img6 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(31).ToString())
+                Dim Img6 As System.Drawing.Image = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(32).ToString())
                 Dim bmp6 As Bitmap = New Bitmap(Img6)
                 Dim img26 As Bitmap = New Bitmap(100, 100)
                 Dim gr6 As Graphics = Graphics.FromImage(img26)

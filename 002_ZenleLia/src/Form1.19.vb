@@ -51,10 +51,10 @@ Partial Public Class Form1
             Dim bmp As Bitmap
             Dim img As Image
             Try
-                ' Photo columns are 1, 12, 13, 14, 30 and 31, drawn left to right at x 40, 170,
+                ' Photo columns are 1, 13, 14, 15, 31 and 32, drawn left to right at x 40, 170,
                 ' 300, 430, 560 and 700. If a file name is empty or the file is missing, FromFile
                 ' throws and that slot stays blank.
-                img = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(1).ToString)
+                img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(1).ToString)
                 bmp = New Bitmap(img)
                 ' Every photo is squeezed into 100 x 100 whatever its aspect ratio, so the six
                 ' slots line up. The source is drawn at 101 x 101 so the scaled picture reaches
@@ -68,7 +68,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                img = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(12).ToString)
+                img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(13).ToString)
                 bmp = New Bitmap(img)
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics
@@ -79,7 +79,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                img = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(13).ToString)
+                img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(14).ToString)
                 bmp = New Bitmap(img)
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics
@@ -90,7 +90,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                img = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(14).ToString)
+                img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(15).ToString)
                 bmp = New Bitmap(img)
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics
@@ -101,7 +101,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                img = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(30).ToString)
+                img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(31).ToString)
                 bmp = New Bitmap(img)
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics
@@ -112,7 +112,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
             Try
-                img = Image.FromFile(My.Settings.imagesFolder & "\" & printalldataset.Tables("assets").Rows(page).Item(31).ToString)
+                img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(32).ToString)
                 bmp = New Bitmap(img)
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics

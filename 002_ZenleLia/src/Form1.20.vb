@@ -66,7 +66,7 @@ Partial Public Class Form1
 
                 ' The stored value is a file name relative to the images folder setting. An empty
                 ' or missing file throws, and that thumbnail slot stays empty.
-                image101 = Image.FromFile(My.Settings.imagesFolder + "\" + printalldataset.Tables("assets").Rows(page).Item(1).ToString())
+                image101 = Image.FromFile(My.Settings.imagesFolder + "/" + printalldataset.Tables("assets").Rows(page).Item(1).ToString())
                 sourceBitmap = New Bitmap(image101)
                 destinationBitmap = New Bitmap(100, 100)
                 newG = Graphics.FromImage(destinationBitmap)
@@ -83,7 +83,7 @@ Partial Public Class Form1
             'image2 ------------------------------------
             Try
 
-                image102 = Image.FromFile(My.Settings.imagesFolder + "\" + printalldataset.Tables("assets").Rows(page).Item(12).ToString())
+                image102 = Image.FromFile(My.Settings.imagesFolder + "/" + printalldataset.Tables("assets").Rows(page).Item(13).ToString())
                 sourceBitmap2 = New Bitmap(image102)
                 destinationBitmap2 = New Bitmap(100, 100)
                 newG2 = Graphics.FromImage(destinationBitmap2)
@@ -100,7 +100,7 @@ Partial Public Class Form1
             'image3
             Try
 
-                image103 = Image.FromFile(My.Settings.imagesFolder + "\" + printalldataset.Tables("assets").Rows(page).Item(13).ToString())
+                image103 = Image.FromFile(My.Settings.imagesFolder + "/" + printalldataset.Tables("assets").Rows(page).Item(14).ToString())
                 sourceBitmap3 = New Bitmap(image103)
                 destinationBitmap3 = New Bitmap(100, 100)
                 newG3 = Graphics.FromImage(destinationBitmap3)
@@ -114,7 +114,7 @@ Partial Public Class Form1
             'image4
             Try
 
-                image104 = Image.FromFile(My.Settings.imagesFolder + "\" + printalldataset.Tables("assets").Rows(page).Item(14).ToString())
+                image104 = Image.FromFile(My.Settings.imagesFolder + "/" + printalldataset.Tables("assets").Rows(page).Item(15).ToString())
                 sourceBitmap4 = New Bitmap(image104)
                 destinationBitmap4 = New Bitmap(100, 100)
                 newG4 = Graphics.FromImage(destinationBitmap4)
@@ -128,7 +128,7 @@ Partial Public Class Form1
             'image5
             Try
 
-                image105 = Image.FromFile(My.Settings.imagesFolder + "\" + printalldataset.Tables("assets").Rows(page).Item(30).ToString())
+                image105 = Image.FromFile(My.Settings.imagesFolder + "/" + printalldataset.Tables("assets").Rows(page).Item(31).ToString())
                 sourceBitmap5 = New Bitmap(image105)
                 destinationBitmap5 = New Bitmap(100, 100)
                 newG5 = Graphics.FromImage(destinationBitmap5)
@@ -142,7 +142,7 @@ Partial Public Class Form1
             'image6
             Try
 
-                image106 = Image.FromFile(My.Settings.imagesFolder + "\" + printalldataset.Tables("assets").Rows(page).Item(31).ToString())
+                image106 = Image.FromFile(My.Settings.imagesFolder + "/" + printalldataset.Tables("assets").Rows(page).Item(32).ToString())
                 sourceBitmap6 = New Bitmap(image106)
                 destinationBitmap6 = New Bitmap(100, 100)
                 newG6 = Graphics.FromImage(destinationBitmap6)

@@ -191,7 +191,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
 
-        iconViewbool = "large"
+        iconViewbool = My.Settings.iconView
 
         FontDialog1.Font = My.Settings.datagridfont
         initializeGridviewheaders()

@@ -47,7 +47,7 @@ Partial Public Class Form1
                         Try
                             ' Delete Record 
                             'get the last portion of the currentDirectory which is the folder name. this is what gets deleted from the database 
-                            currentDirectory = currentDirectory.Substring(currentDirectory.LastIndexOf("\") + 1)
+                            currentDirectory = currentDirectory.Substring(currentDirectory.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                             ' Doubling single quotes keeps a name inside the SQL literal, e.g.
                             ' Bob's Shed becomes 'Bob''s Shed'.
                             SQLStr = "DELETE FROM assets WHERE location like '" & Replace(currentDirectory, "'", "''") & "'"
@@ -560,8 +560,11 @@ Partial Public Class Form1
             If d.Name <> "" Then
 
                 My.Settings.itemintrash = "yes"
-                TreeView1.Nodes(1).ImageIndex = 2
-                TreeView1.Nodes(1).SelectedImageIndex = 2
+                Try
+                    TreeView1.Nodes(1).ImageIndex = 2
+                    TreeView1.Nodes(1).SelectedImageIndex = 2
+                Catch ex As Exception
+                End Try
             Else
             End If
 

@@ -608,7 +608,7 @@ Partial Public Class Form1
 
         ' TempNode must already be allocated with indexes 0 to 16. This loop is not inside a Try.
         For i = 1 To 16
-            TempNode(i) = New ListViewItem()
+            TempNode(i) = New ListViewItem("Blank")
         Next
 
         Try
@@ -642,7 +642,7 @@ Partial Public Class Form1
 
 
         Try
-            ' All 17 slots are added. Slot 0 holds the photo and slots 1 to 16 hold empty items.
+            ' All 17 slots are added. Slot 0 holds the photo and slots 1 to 16 are "Blank" items.
             Me.ListView1.Items.AddRange(Me.TempNode)
 
             For i = 0 To 16

@@ -150,7 +150,7 @@ Partial Public Class Form1
             txtSoldprice.Text = ""
         End Try
         Try
-            txtDatesold.Text = DataGridView1.Rows(rowindex).Cells(20).Value
+            txtDatesold.Text = DataGridView1.Rows(rowindex).Cells(21).Value
         Catch ex As Exception
             txtDatesold.Text = ""
         End Try

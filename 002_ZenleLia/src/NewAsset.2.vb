@@ -173,12 +173,12 @@ Partial Public Class NewAsset
 
             Try
                 value2(x) = ListView1.Items(x).Tag
-                Dim y As Integer = value2(x).LastIndexOf("\")
+                Dim y As Integer = value2(x).LastIndexOf(Path.DirectorySeparatorChar)
                 Dim filename As String = value2(x).Substring(y + 1)
                 Dim fullpath As String = value2(x)
                 Dim myimage As Image = Image.FromFile(value2(x))
                 Try
-                    myimage.Save(My.Settings.imagesFolder & "\" & filename)
+                    myimage.Save(My.Settings.imagesFolder & "/" & filename)
                 Catch ex As Exception
 
 
@@ -219,6 +219,7 @@ Partial Public Class NewAsset
             da.SelectCommand = cmd
             conn.Open()
             da.SelectCommand.ExecuteNonQuery()
+            ds.Tables("assets").Clear()
             da.Fill(ds.Tables("assets"))
             conn.Close()
             If login.authKey(My.Settings.serial, "assetmanagement314159265") = True Then
@@ -485,7 +486,7 @@ skip:
 
         Next
     End Sub
-    Private Sub NewAsset_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub NewAsset_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         Dim nodeCol As System.Windows.Forms.TreeNodeCollection = Form1.TreeView1.Nodes
         RecurseNodes(nodeCol)
         Form1.initializeGridviewheaders()

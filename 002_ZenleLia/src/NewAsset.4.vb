@@ -96,7 +96,7 @@ Partial Public Class NewAsset
             ListView2.Items(ListView2.Items.Count - 1).Tag = fullpath
 
             Dim str As String = fullpath
-            Dim pos As Int32 = str.LastIndexOf("\")
+            Dim pos As Int32 = str.LastIndexOf(IO.Path.DirectorySeparatorChar)
             str = str.Substring(pos + 1)
 
             ListView2.Items(ListView2.Items.Count - 1).Text = str
@@ -347,7 +347,8 @@ Partial Public Class NewAsset
         da.SelectCommand.ExecuteNonQuery()
         da.Fill(ds.Tables("assets"))
         conn.Close()
-        Dim curID As Integer = ds.Tables("assets").Rows(0)(0).ToString()
+        Dim curID As Integer
+        If ds.Tables("assets").Rows.Count > 0 Then curID = ds.Tables("assets").Rows(0)(0).ToString()
         Try
             DataGridView1.Rows(e.Row.Index - 1).Cells(0).Value = curID + 1
         Catch ex As Exception

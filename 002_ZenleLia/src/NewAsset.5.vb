@@ -55,7 +55,7 @@ Partial Public Class NewAsset
     ''' Accepts any text Double.TryParse accepts under the current culture, such as "1,200.50" in an
     ''' English locale; anything else is rejected and replaced by a single space.
     ''' </summary>
-    Private Sub txtPurchaseprice_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtPurchaseprice_TextChanged(sender As Object, e As EventArgs) Handles txtPurchaseprice.TextChanged
         Dim i As Double
         If Double.TryParse(txtPurchaseprice.Text, i) = True Then
 
@@ -75,7 +75,7 @@ Partial Public Class NewAsset
     ''' <summary>
     ''' Same rule as the purchase price: numbers only, with a single space meaning cleared.
     ''' </summary>
-    Private Sub txtCosttoreplace_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtCosttoreplace_TextChanged(sender As Object, e As EventArgs) Handles txtCosttoreplace.TextChanged
         Dim i As Double
         If Double.TryParse(txtCosttoreplace.Text, i) = True Then
 

@@ -241,7 +241,7 @@ Public Class NewLocation
                 If imagename(img) <> "" Then
 
                     Try
-                        My.Computer.FileSystem.DeleteFile(imagename(img), Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(imagename(img), Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
                         ListView1.SelectedItems(0).Remove()
                         ImageList1.Images.RemoveAt(img)
                         PictureBox1.Image = Nothing

@@ -50,7 +50,7 @@ Partial Public Class options
                         ' x extracts with stored paths, -y answers yes to every prompt so existing
                         ' files are overwritten, and -o takes the output folder with no space
                         ' before it. Paths are quoted because they may contain spaces.
-                        unzipIt.StartInfo.Arguments = " x -y " & Chr(34) & My.Settings.imagesFolder & "\backupall.zip" & Chr(34) & " -o" & Chr(34) & My.Settings.imagesFolder & Chr(34) & " -pARCHIVE_PASSWORD"
+                        unzipIt.StartInfo.Arguments = " x -y " & Chr(34) & My.Settings.imagesFolder & "\backupall.zip" & Chr(34) & " -o" & Chr(34) & My.Settings.imagesFolder & Chr(34) & " -pAhI314159265"
 
 
                         unzipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -72,7 +72,7 @@ Partial Public Class options
                     unzipIt = New Process
                     Try
                         unzipIt.StartInfo.FileName = Application.StartupPath + "\7za.exe"
-                        unzipIt.StartInfo.Arguments = " x -y " & Chr(34) & My.Settings.imagesFolder & "\database.zip" & Chr(34) & " -o" & Chr(34) & My.Settings.imagesFolder & Chr(34) & " -pARCHIVE_PASSWORD"
+                        unzipIt.StartInfo.Arguments = " x -y " & Chr(34) & My.Settings.imagesFolder & "\database.zip" & Chr(34) & " -o" & Chr(34) & My.Settings.imagesFolder & Chr(34) & " -pAhI314159265"
 
 
 
@@ -115,7 +115,7 @@ Partial Public Class options
                     unzipIt.StartInfo.FileName = Application.StartupPath + "\7za.exe"
                     ' ZipFiles adds the Locations folder itself, so extracting into application
                     ' data recreates the Locations folder there.
-                    unzipIt.StartInfo.Arguments = "x -y " & Chr(34) & My.Settings.imagesFolder & "\folders.zip" & Chr(34) & " -o" & Chr(34) & My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & Chr(34) & " -pARCHIVE_PASSWORD"
+                    unzipIt.StartInfo.Arguments = "x -y " & Chr(34) & My.Settings.imagesFolder & "\folders.zip" & Chr(34) & " -o" & Chr(34) & My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & Chr(34) & " -pAhI314159265"
 
 
                     unzipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -149,7 +149,7 @@ Partial Public Class options
                     unzipIt.StartInfo.FileName = Application.StartupPath + "\7za.exe"
                     ' notes.zip was built from notes\*, so its entries have no folder prefix and
                     ' must be extracted into the notes folder.
-                    unzipIt.StartInfo.Arguments = "x -y " & Chr(34) & My.Settings.imagesFolder & "\notes.zip" & Chr(34) & " -o" & Chr(34) & My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\notes" & Chr(34) & " -pARCHIVE_PASSWORD"
+                    unzipIt.StartInfo.Arguments = "x -y " & Chr(34) & My.Settings.imagesFolder & "\notes.zip" & Chr(34) & " -o" & Chr(34) & My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\notes" & Chr(34) & " -pAhI314159265"
 
 
                     unzipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -380,7 +380,7 @@ Partial Public Class options
         zipIt.StartInfo.FileName = Application.StartupPath + "\7za.exe"
         ' -tzip forces zip format. Using notes\* stores the entries without the notes folder,
         ' matching the restore, which extracts into the notes folder.
-        zipIt.StartInfo.Arguments = "a -tzip " & Chr(34) & My.Settings.imagesFolder & "\notes.zip" & Chr(34) & " " & Chr(34) & locations2 & "\notes\*" & Chr(34) & " -pARCHIVE_PASSWORD"
+        zipIt.StartInfo.Arguments = "a -tzip " & Chr(34) & My.Settings.imagesFolder & "\notes.zip" & Chr(34) & " " & Chr(34) & locations2 & "\notes\*" & Chr(34) & " -pAhI314159265"
 
 
         zipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -396,7 +396,7 @@ Partial Public Class options
         zipIt = New Process
         zipIt.StartInfo.FileName = Application.StartupPath + "\7za.exe"
         ' The folder path is passed without a wildcard, so entries start with Locations\.
-        zipIt.StartInfo.Arguments = "a -tzip " & Chr(34) & My.Settings.imagesFolder & "\folders.zip" & Chr(34) & " " & Chr(34) & locations & Chr(34) & " -pARCHIVE_PASSWORD" 'backup file
+        zipIt.StartInfo.Arguments = "a -tzip " & Chr(34) & My.Settings.imagesFolder & "\folders.zip" & Chr(34) & " " & Chr(34) & locations & Chr(34) & " -pAhI314159265" 'backup file
 
 
 
@@ -421,7 +421,7 @@ Partial Public Class options
         ' The wildcard takes everything in the images folder, including notes.zip, folders.zip and
         ' assetsdb.mdb made just above. Each run of 7za is limited to one second, as for the other
         ' archives.
-        zipIt.StartInfo.Arguments = "a -tzip " & Chr(34) & My.Settings.imagesFolder & "\backupall.zip" & Chr(34) & " " & Chr(34) & My.Settings.imagesFolder & "\*" & Chr(34) & " -pARCHIVE_PASSWORD"
+        zipIt.StartInfo.Arguments = "a -tzip " & Chr(34) & My.Settings.imagesFolder & "\backupall.zip" & Chr(34) & " " & Chr(34) & My.Settings.imagesFolder & "\*" & Chr(34) & " -pAhI314159265"
 
 
         zipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden

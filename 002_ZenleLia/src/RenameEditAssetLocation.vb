@@ -225,6 +225,7 @@ Public Class RenameEditAssetLocation
         For i = 0 To ImageList1.Images.Count - 1
             ListView1.Items.Add("", i)
         Next
+        customlistviewicons()
         Try
             If My.Settings.useserver = "yes" Then
                 sqlconn = New SqlConnection(My.Settings.sqlserverconnectionstring)
@@ -274,7 +275,6 @@ Public Class RenameEditAssetLocation
 
         End Try
         TextBox1.Text = editAsset.strNode
-        customlistviewicons()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -383,7 +383,7 @@ Public Class RenameEditAssetLocation
 
                 Else
                     Try
-                        My.Computer.FileSystem.DeleteFile(imagename(index),
+                        FileIO.FileSystem.DeleteFile(imagename(index),
                      Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs,
                      Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
 

@@ -19,6 +19,7 @@ Partial Class RenameLocation
             ListView1.Items.Add("", i)
         Next
 
+        customlistviewicons()
         Try
             If My.Settings.useserver = "yes" Then 'server mode
                 sqlconn = New SqlClient.SqlConnection(My.Settings.sqlserverconnectionstring)
@@ -75,7 +76,6 @@ Partial Class RenameLocation
 
         TextBox1.Text = Form1.strNode
 
-        customlistviewicons()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim node = TextBox1.Text
@@ -348,7 +348,7 @@ Partial Class RenameLocation
                 Else
                     Try
 
-                        My.Computer.FileSystem.DeleteFile(imagename(whichpic), Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(imagename(whichpic), Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
                         ListView1.SelectedItems(0).Remove()
                         ImageList1.Images.RemoveAt(whichpic)
                         PictureBox1.Image = Nothing

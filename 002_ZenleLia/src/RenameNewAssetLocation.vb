@@ -38,6 +38,7 @@ Public Class RenameNewAssetLocation
             ListView1.Items.Add("", i)
 
         Next
+        customlistviewicons()
         'get current selected location's icon
         Try
             If My.Settings.useserver = "yes" Then
@@ -90,7 +91,6 @@ Public Class RenameNewAssetLocation
         End Try
         TextBox1.Text = NewAsset.strNode
        
-        customlistviewicons()
 
 
     End Sub
@@ -424,7 +424,7 @@ Public Class RenameNewAssetLocation
                 ' icons can be deleted. With no selection imageindex stays 0.
                 If Not imagename(imageindex) = "" Then
                     Try
-                        My.Computer.FileSystem.DeleteFile(imagename(imageindex), UIOption.OnlyErrorDialogs, RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(imagename(imageindex), UIOption.OnlyErrorDialogs, RecycleOption.SendToRecycleBin)
                         ListView1.SelectedItems(0).Remove()
                         ImageList1.Images.RemoveAt(imageindex)
                         PictureBox1.Image = Nothing

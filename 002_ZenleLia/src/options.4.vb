@@ -13,7 +13,7 @@ Partial Public Class options
     Sub restorefulllocalbackup()
         Dim myProcess As New Process()
         Try
-            myProcess.StartInfo.FileName = "7za.exe"
+            myProcess.StartInfo.FileName = Application.StartupPath & "\7za.exe"
             myProcess.StartInfo.Arguments = " x -y " & Chr(34) & My.Settings.backupdatabaselocation & "\backupall.zip" & Chr(34) & " -o" & Chr(34) & My.Settings.imagesFolder & Chr(34) & " -pAhI314159265"
             myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             myProcess.StartInfo.CreateNoWindow = True
@@ -28,7 +28,7 @@ Partial Public Class options
         End Try
 
         myProcess = New Process()
-        myProcess.StartInfo.FileName = "7za.exe"
+        myProcess.StartInfo.FileName = Application.StartupPath & "\7za.exe"
         myProcess.StartInfo.Arguments = "x -y " & Chr(34) & My.Settings.imagesFolder & "\folders.zip" & Chr(34) & " -o" & Chr(34) & My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & Chr(34) & " -pAhI314159265"
         myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         myProcess.StartInfo.CreateNoWindow = True
@@ -40,7 +40,7 @@ Partial Public Class options
         myProcess.Close()
 
         myProcess = New Process()
-        myProcess.StartInfo.FileName = "7za.exe"
+        myProcess.StartInfo.FileName = Application.StartupPath & "\7za.exe"
         myProcess.StartInfo.Arguments = "x -y " & Chr(34) & My.Settings.imagesFolder & "\notes.zip" & Chr(34) & " -o" & Chr(34) & My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\notes" & Chr(34) & " -pAhI314159265"
         myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         myProcess.StartInfo.CreateNoWindow = True

@@ -3,10 +3,10 @@ Imports System.IO
 Partial Public Class options
     Inherits System.Windows.Forms.Form
 
-    Dim conn As OleDb.OleDbConnection
-    Dim cmd As OleDb.OleDbCommand
-    Dim da As OleDb.OleDbDataAdapter
-    Dim ds As DataSet
+    Dim conn As New OleDb.OleDbConnection
+    Dim cmd As New OleDb.OleDbCommand
+    Dim da As New OleDb.OleDbDataAdapter
+    Dim ds As New DataSet
     Dim sConn As String
 
     Private updateprogmethod As Action
