@@ -197,15 +197,19 @@ Public Class LocationTests
     <Fact>
     Public Sub DraggingLocationNodeOntoAnotherMovesItsFolder()
         Dim main As ZenleLia.Form1 = MainWindow()
+        main.TabControl1.SelectedIndex = 1 ' the tree shows, so the drop point finds its node
         Dim moved As String = AddLocation(Unique("Desk"))
         Dim target As String = AddLocation(Unique("Study"))
         Dim invoke = Sub(name As String, e As EventArgs) GetType(Control).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(main.TreeView1, {e})
-        ' The mouse rests on the node (hover), then drags it onto the target node.
-        GetType(TreeView).GetMethod("OnNodeMouseHover", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main.TreeView1, {New TreeNodeMouseHoverEventArgs(Node(moved))})
-        invoke("OnMouseHover", EventArgs.Empty)
         Node(target).EnsureVisible()
         Dim bounds As Rectangle = Node(target).Bounds
         Dim drop As Point = main.TreeView1.PointToScreen(New Point(bounds.X + 5, bounds.Y + bounds.Height \ 2))
+        ' The mouse rests on the node (hover), then drags it onto the target node. The screen's pointer is
+        ' moved off the window first, so that no hover of its own names another node.
+        Cursor.Position = New Point(Screen.PrimaryScreen.Bounds.Right - 1, Screen.PrimaryScreen.Bounds.Bottom - 1)
+        Application.DoEvents()
+        GetType(TreeView).GetMethod("OnNodeMouseHover", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main.TreeView1, {New TreeNodeMouseHoverEventArgs(Node(moved))})
+        invoke("OnMouseHover", EventArgs.Empty)
         invoke("OnDragDrop", New DragEventArgs(New DataObject(Node(moved)), 0, drop.X, drop.Y, DragDropEffects.Move, DragDropEffects.Move))
         Dim now As String = target & "\" & moved.Substring(10)
         Assert.True(Directory.Exists(Folder(now)))

@@ -56,7 +56,7 @@ Public Class ReportTests
         For Each report As ToolStripItem In {main.ToolStripButton11, main.SelectedAssetToolStripMenuItem}
             Dim page = Print(report).Single()
             Assert.Equal(6, page.Pictures)
-            For Each field In {globe, place.Split("\"c).Last(), "Maps", "Shop", "Item name", "Number Made"}
+            For Each field In {globe, place.Split("\"c).Last(), "Maps", "Shop", "Item name", "Manufacturer"}
                 Assert.Contains(field, page.Text)
             Next
         Next
