@@ -227,10 +227,14 @@ Public Class OptionsTests
 
         ZipFiles(o) ' Backup everything with backup to internet, behind its gates
         Forms.UploadProgress.Show()
+        Forms.UploadProgress.ProgressBar1.Value = 1
         o.BackgroundWorker1.RunWorkerAsync()
         Dim uploaded = Path.Combine(root, "ftp", "backupall.zip")
         Dim size = New FileInfo(Path.Combine(root, "images", "backupall.zip")).Length
-        Assert.True(Pump(Function() Forms.UploadProgress.ProgressBar1.Value >= 50 AndAlso File.Exists(uploaded) AndAlso New FileInfo(uploaded).Length = size, 60)) ' WebClient ends an upload at 50 %
+        Assert.True(Pump(Function() File.Exists(uploaded) AndAlso New FileInfo(uploaded).Length = size, 30))
+        ' The upload's progress reaches the window: WebClient reports 0 % and, once sent, 50 % (never 100 %
+        ' for FTP), from pool threads, so they may come in either order.
+        Assert.True(Pump(Function() Forms.UploadProgress.ProgressBar1.Value <> 1))
         Dim names = Contents(uploaded)
         Assert.Contains(Path.Combine("Locations", id), names)
         Assert.Contains(id & ".txt", names)
@@ -354,10 +358,10 @@ Public Class OptionsTests
             Assert.Equal(1, closing)
             Assert.Single(updaters)
 
-            Dim second As New ZenleLia.Form1 ' check at start: a main window's Load asks too
-            Dialogs.Messages.Clear()
-            Dialogs.Answering(AddressOf second.Show, DialogResult.No)
-            second.Dispose()
+            Using second As New ZenleLia.Form1 ' check at start: a main window's Load asks too
+                Dialogs.Messages.Clear()
+                Dialogs.Answering(Sub() GetType(ZenleLia.Form1).GetMethod("Form1_Load", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(second, {second, EventArgs.Empty}), DialogResult.No)
+            End Using
             Assert.Equal({"There is an update available. Do you want to download and install it?"}, Dialogs.Messages)
         Finally
             If server IsNot Nothing Then server.Kill()

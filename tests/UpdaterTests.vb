@@ -96,6 +96,8 @@ Public Class UpdaterTests
         Assert.Contains("Are you sure you want to restart the download?", Dialogs.Messages)
         Assert.True(form.IsDisposed)
         Dim started As List(Of Integer) = Updaters().Except(before).ToList()
+        Threading.Thread.Sleep(4000) ' it makes its window and runs on
+        Assert.Equal(started, Updaters().Intersect(started))
         For Each id As Integer In started
             Process.GetProcessById(id).Kill()
         Next

@@ -97,7 +97,7 @@ Public Class Form1
         Dim dia As DialogResult = MessageBox.Show("Are you sure you want to restart the download?", "Restart?", MessageBoxButtons.YesNo)
         If dia = Windows.Forms.DialogResult.Yes Then
             Me.Close()
-            Process.Start(Application.StartupPath & "\Updater.exe")
+            Process.Start(Application.StartupPath & "/Updater.exe")
         End If
     End Sub
 

@@ -120,7 +120,7 @@ Partial Public Class Form1
         Catch ex As Exception
             MsgBox("Form1 " & ex.Message)
         End Try
-        Process.Start(Application.StartupPath & "\BackupScheduler.exe", "database")
+        Process.Start(Application.StartupPath & "/BackupScheduler.exe", "database")
     End Sub
 
     Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
@@ -181,7 +181,7 @@ Partial Public Class Form1
                 If result = DialogResult.Yes Then
                     ' The updater is started even if FormClosing cancels the close.
                     Me.Close()
-                    Process.Start(Application.StartupPath & "\Updater.exe")
+                    Process.Start(Application.StartupPath & "/Updater.exe")
                 End If
             Else
 
