@@ -95,6 +95,7 @@ Public Class UpdaterTests
         Dialogs.Answering(Sub() form.Button1.PerformClick(), DialogResult.Yes)
         Assert.Contains("Are you sure you want to restart the download?", Dialogs.Messages)
         Assert.True(form.IsDisposed)
+        Pump(Function() Updaters().Except(before).Any()) ' its command line shows once it runs
         Dim started As List(Of Integer) = Updaters().Except(before).ToList()
         Threading.Thread.Sleep(4000) ' it makes its window and runs on
         Assert.Equal(started, Updaters().Intersect(started))
