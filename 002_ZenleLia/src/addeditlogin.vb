@@ -37,17 +37,12 @@ Public Class addeditlogin
         Me.Close()
     End Sub
 
-    Private Sub userid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles userid.TextChanged
-        If userid.Text.Contains("'") Then
-            userid.Text = userid.Text.Replace("'", "`")
+    ' As at the first run, "'" is typed as "`", so that the login window matches the name and password.
+    Private Sub field_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles userid.TextChanged, password.TextChanged
+        Dim box As TextBox = sender
+        If box.Text.Contains("'") Then
+            box.Text = box.Text.Replace("'", "`")
         End If
-        userid.SelectionStart = userid.TextLength
-    End Sub
-
-    Private Sub password_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles password.TextChanged
-        If password.Text.Contains("'") Then
-            password.Text = password.Text.Replace("'", "`")
-        End If
-        password.SelectionStart = password.TextLength
+        box.SelectionStart = box.TextLength
     End Sub
 End Class
