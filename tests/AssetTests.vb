@@ -38,6 +38,7 @@ Public Class AssetTests
         window.TabControl1.SelectedTab = window.TabPage3
         Dialogs.Answering(AddressOf window.Button2.PerformClick, other:=Sub(f) ChooseFiles(f, manual))
         window.TabControl1.SelectedTab = window.TabPage5
+        Assert.False(window.DataGridView1.Columns(0).Visible)
         TypeRow(window.DataGridView1, "drawers", "3")
         Dialogs.Answering(AddressOf window.Button14.PerformClick)
 

@@ -141,6 +141,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub SearchFindsByEachFieldAndClearReloads()
         Dim main As ZenleLia.Form1 = MainWindow()
+        Assert.Equal(180, main.ToolStripButton4.Bounds.Width)
         Dim searches = {({main.ByIDToolStripMenuItem, made.Ids(1).ToString(), "Desk"}),
                         ({main.ByAssetNameToolStripMenuItem, "Chair" & made.Tag, "Chair"}),
                         ({main.ByLocationToolStripMenuItem, made.Tag, "Box Desk Chair"}),
@@ -221,6 +222,17 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub TreeComesBackAfterTheSettingsAreSavedAndReloaded()
+        Dim main As ZenleLia.Form1 = MainWindow()
+        ZenleLia.My.Settings.Save()
+        ZenleLia.My.Settings.Reload()
+        main.Close()
+        main = Browse()
+        Assert.Equal({"Locations", "Trash"}, main.TreeView1.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Assert.Equal({"Box", "Desk", "Chair"}.Select(Function(n) n & made.Tag), Names(main))
+    End Sub
+
+    <Fact>
     Public Sub SummaryTotalsTheListedAssets()
         Dim main As ZenleLia.Form1 = Browse()
         main.TabControl1.SelectedIndex = 2
@@ -252,12 +264,13 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ExitAsksWhileEditAssetHasChangesThenEndsTheProgram()
         Dim main As ZenleLia.Form1 = Browse()
+        Dim start As ZenleLia.login = Forms.login
         main.ToolStripButton3.PerformClick()
         Forms.editAsset.txtAssetname.Text &= "!"
         main.ExitToolStripMenuItem.PerformClick()
         Assert.True(Forms.AreyouSureForm1.Visible AndAlso main.Visible)
         Forms.AreyouSureForm1.Button2.PerformClick()
-        Assert.True(main.Visible)
+        Assert.True(main.Visible AndAlso Not start.IsDisposed)
         main.ExitToolStripMenuItem.PerformClick()
         Forms.AreyouSureForm1.Button1.PerformClick()
         Assert.False(main.Visible OrElse Forms.login.Visible)

@@ -386,10 +386,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ExitToolStripMenuItem.Click
-        ' This form closes before login, and errors from closing either form are ignored.
+        ' Form1_FormClosed closes login once this form really closes; errors from closing are ignored.
         Try
             Me.Close()
-            login.Close()
         Catch ex As Exception
 
         End Try

@@ -831,6 +831,7 @@ Partial Class Form1
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
         Me.ToolStripButton4.Size = New System.Drawing.Size(180, 25)
+        Me.ToolStripButton4.TextBox.MinimumSize = Me.ToolStripButton4.Size
         Me.ToolStripButton4.ToolTipText = "Type and press Enter to search"
         '
         'ToolStripButton8

@@ -140,7 +140,7 @@ Partial Public Class NewAsset
         Catch ex As Exception
         End Try
     End Sub
-    Sub hidegridheaders()
+    Sub hidegridheaders() Handles DataGridView1.DataBindingComplete
         Try
             ' Relies on the column order of userfields and must run after the grid is bound. With
             ' fewer than seven columns the Catch skips the remaining labels.

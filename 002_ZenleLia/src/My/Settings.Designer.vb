@@ -54,10 +54,10 @@ Namespace My
             End Get
         End Property
 
-        ' Mono saves a setting that was never read as empty: read each one before saving.
+        ' Mono saves a setting that still holds its default as empty: give each one its own value before saving.
         Protected Overrides Sub OnSettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs)
             For Each setting As Global.System.Configuration.SettingsProperty In Me.Properties
-                Dim value As Object = Me(setting.Name)
+                Me(setting.Name) = Me(setting.Name)
             Next
             MyBase.OnSettingsSaving(sender, e)
         End Sub
