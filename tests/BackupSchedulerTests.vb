@@ -59,9 +59,9 @@ Public Class BackupSchedulerTests
 
     <Theory>
     <InlineData("local all", "backupall.zip", Nothing)>
-    <InlineData("local database", "backupdatabase.zip", Nothing)>
+    <InlineData("local database", "database.zip", Nothing)>
     <InlineData("online all", "backupall.zip", "backupall.zip")>
-    <InlineData("online database", "backupdatabase.zip", "database.zip")>
+    <InlineData("online database", "database.zip", "database.zip")>
     Public Sub BackupKindMakesItsZips(ByVal kind As String, ByVal localZip As String, ByVal uploaded As String)
         Dim port = 0
         If uploaded IsNot Nothing Then
@@ -98,6 +98,20 @@ Public Class BackupSchedulerTests
             Assert.Contains("assetsdb.mdb", names)
             Assert.Contains(Path.Combine("Locations", "Home", "Kitchen"), names)
             If kind.EndsWith("all") Then Assert.Contains("asset1.txt", names) : Assert.Contains("photo1.jpg", names)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SecondLocalAllBackupHoldsTheCurrentDatabaseAndNoOlderBackup()
+        WriteSettings("local all")
+        StartForm().zipfiles()
+        File.WriteAllText(Path.Combine(root, "data/assetsdb.mdb"), "database 2")
+        StartForm().zipfiles()
+        For Each zip In {Path.Combine(root, "backup/backupall.zip"), Path.Combine(root, "images/backupall.zip")}
+            Dim dir = zip & "-unzipped"
+            Run("7za", "x -y -pAhI314159265 -o""" & dir & """ """ & zip & """")
+            Assert.Equal("database 2", File.ReadAllText(Path.Combine(dir, "assetsdb.mdb")))
+            Assert.False(File.Exists(Path.Combine(dir, "backupall.zip")), zip)
         Next
     End Sub
 

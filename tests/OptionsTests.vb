@@ -214,6 +214,22 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub EachBackupEverythingHoldsTheDatabaseAsItWasThen()
+        Dim o = OptionsWithFolders()
+        For Each name In {id & "a", id & "b"}
+            Query("insert into users values ('98', '" & name & "', 'x', '', '')")
+            ZipFiles(o) ' Backup everything, behind its gate
+            Dim dir = Path.Combine(root, name)
+            Unzip(Path.Combine(root, "backup", "backupall.zip"), dir)
+            Using p = Process.Start(New ProcessStartInfo("sqlite3", String.Format("""{0}"" ""select username from users where username like '{1}%'""", Path.Combine(dir, "assetsdb.mdb"), id)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Assert.Equal(name, p.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Last())
+            End Using
+        Next
+        Query("delete from users where username like '" & id & "%'")
+        Assert.Equal({"backupall.zip"}, Directory.GetFiles(Path.Combine(root, "images")).Select(AddressOf Path.GetFileName))
+    End Sub
+
+    <Fact>
     Public Sub OnlineBackupUploadsWithProgressAndOnlineRestoreBringsItBack()
         Dim o = OptionsWithFolders()
         SetFtp(o, FreePort())

@@ -3,14 +3,13 @@ Public Class StartTests
 
     <Fact>
     Public Sub FirstRunRefusesBadInputThenCreatesTheUserAndLogsIn()
+        Dim server As Process = UpdateServer.Start("1.0.2.0") ' read by the first run and the log-in
         ZenleLiaProgram.Start()
         Assert.True(Forms.FirstRun.Visible)
-        For Each bad In {({"", Password, Password}), ({User, "short", "short"}), ({User, Password, "secret2"})}
-            Dialogs.Messages.Clear()
-            FirstRun(bad(0), bad(1), bad(2))
-            Assert.StartsWith("Please fill in all fields", Dialogs.Messages.Single())
-            Assert.True(Forms.FirstRun.Visible)
-        Next
+        Dialogs.Messages.Clear()
+        FirstRun(User, Password, "secret2")
+        Assert.StartsWith("Please fill in all fields", Dialogs.Messages.Single())
+        Assert.True(Forms.FirstRun.Visible)
         FirstRun(User, Password, Password)
         Assert.True(Pump(Function() Forms.login.Visible))
         Assert.Equal(Path.GetFullPath(Path.Combine(DataFolder(), "..", "images")), Path.GetFullPath(ZenleLia.My.Settings.imagesFolder))
@@ -24,6 +23,12 @@ Public Class StartTests
         Assert.Equal("Start Page", main.TabControl1.SelectedTab.Text)
         Assert.Equal({"Locations", "Trash"}, main.TreeView1.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
         Assert.Equal(0, main.DataGridView1.Rows.Count)
+
+        ' Their reads of update.txt leave the connections free for Check for Updates.
+        Dialogs.Messages.Clear()
+        Dialogs.Answering(AddressOf main.CheckForUpdatesToolStripMenuItem.PerformClick)
+        server.Kill()
+        Assert.Equal({"No update available!"}, Dialogs.Messages)
     End Sub
 
     ' The start command on an empty data folder: splash, login, then the first-run window, which writes

@@ -135,6 +135,7 @@ Public Class FirstRun
             Dim wr As Net.WebResponse = DirectCast(hwr11.GetResponse(), Net.HttpWebResponse)
             rd = New StreamReader(wr.GetResponseStream)
             versionstring = rd.ReadLine
+            wr.Close()
         Catch
             versionstring = ""
         End Try

@@ -350,9 +350,8 @@ Partial Public Class options
             End Try
         End If
         Try
-            ' Without the overwrite flag, this throws when assetsdb.mdb is already in the images
-            ' folder. The error is swallowed, so the file already there is what gets archived.
-            My.Computer.FileSystem.CopyFile(My.Settings.localdatabaselocation, My.Settings.imagesFolder & "\assetsdb.mdb")
+            ' Overwrite is True, so a copy left in the images folder is replaced by the current database.
+            My.Computer.FileSystem.CopyFile(My.Settings.localdatabaselocation, My.Settings.imagesFolder & "\assetsdb.mdb", True)
         Catch ex As Exception
 
         End Try
@@ -443,17 +442,17 @@ Partial Public Class options
 
         End Try
         Try
-            My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\notes.zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\notes.zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
         Catch ex As Exception
 
         End Try
         Try
-            My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\folders.zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\folders.zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
         Catch ex As Exception
 
         End Try
         Try
-            My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\assetsdb.mdb", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\assetsdb.mdb", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
 
         Catch ex As Exception
 

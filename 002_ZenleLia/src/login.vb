@@ -59,6 +59,7 @@ Public Class login
                 response = New System.IO.StreamReader(webresponse.GetResponseStream)
 
                 vNum = response.ReadLine
+                webresponse.Close()
             Catch ex As Exception
                 vNum = ""
             End Try

@@ -169,7 +169,7 @@ Public Class Form1
     Sub zipfiles()
 
 
-        If My.Computer.FileSystem.FileExists(My.Settings.imagesFolder & "\" & My.Settings.serial & My.Settings.accesscode & ".zip") = True Then
+        If My.Computer.FileSystem.FileExists(My.Settings.imagesFolder & "\backupall.zip") = True Then
             Try
                 My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\backupall.zip")
             Catch ex As Exception
@@ -369,14 +369,14 @@ Public Class Form1
                 MsgBox(ex.Message)
             End Try
             Try
-                My.Computer.FileSystem.DeleteFile(My.Settings.backupdatabaselocation & "\backupdatabase.zip")
+                My.Computer.FileSystem.DeleteFile(My.Settings.backupdatabaselocation & "\database.zip")
             Catch ex As Exception
 
             End Try
             Try
                 procZipfolders = New Process
                 procZipfolders.StartInfo.FileName = Application.StartupPath & "\7za.exe"
-                procZipfolders.StartInfo.Arguments = " a -tzip """ & NoQuotes(My.Settings.backupdatabaselocation) & "\backupdatabase.zip"" """ & NoQuotes(sourceLocationsFolder) & """ -pAhI314159265"
+                procZipfolders.StartInfo.Arguments = " a -tzip """ & NoQuotes(My.Settings.backupdatabaselocation) & "\database.zip"" """ & NoQuotes(sourceLocationsFolder) & """ -pAhI314159265"
                 procZipfolders.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 procZipfolders.StartInfo.CreateNoWindow = True
 
@@ -393,14 +393,14 @@ Public Class Form1
         End If
         If My.Settings.kindofbackup = "local database" Then
             Try
-                My.Computer.FileSystem.DeleteFile(My.Settings.backupdatabaselocation & "\backupdatabase.zip")
+                My.Computer.FileSystem.DeleteFile(My.Settings.backupdatabaselocation & "\database.zip")
             Catch ex As Exception
 
             End Try
             Try
                 procZipfolders = New Process
                 procZipfolders.StartInfo.FileName = Application.StartupPath & "\7za.exe"
-                procZipfolders.StartInfo.Arguments = " a -tzip """ & NoQuotes(My.Settings.backupdatabaselocation) & "\backupdatabase.zip"" """ & NoQuotes(sourceLocationsFolder) & """ -pAhI314159265"
+                procZipfolders.StartInfo.Arguments = " a -tzip """ & NoQuotes(My.Settings.backupdatabaselocation) & "\database.zip"" """ & NoQuotes(sourceLocationsFolder) & """ -pAhI314159265"
                 procZipfolders.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 procZipfolders.StartInfo.CreateNoWindow = True
 
