@@ -187,10 +187,14 @@ Public Class LocationTests
         Assert.Equal(1, main.TreeView1.Nodes(1).ImageIndex)
 
         ' The toolbar button with the Trash node chosen in the tree menu.
-        UseMenu(AddLocation(Unique("Porch")), main.DeleteContainerToolStripMenuItem)
+        Dim porch As String = AddLocation(Unique("Porch"))
+        AddAsset(Unique("Chair"), porch)
+        UseMenu(porch, main.DeleteContainerToolStripMenuItem)
         ClickNode(Node("Trash"), MouseButtons.Right)
         Dialogs.Answering(AddressOf main.ToolStripButton6.PerformClick, DialogResult.Yes)
         Assert.Empty(Directory.GetFileSystemEntries(Folder("Trash")))
+        Assert.Equal(0, AssetsIn(porch.Substring(10)))
+        Assert.Empty(IconRows(porch.Substring(10)))
         Assert.Equal(1, main.TreeView1.Nodes(1).ImageIndex)
     End Sub
 
@@ -204,12 +208,11 @@ Public Class LocationTests
         Node(target).EnsureVisible()
         Dim bounds As Rectangle = Node(target).Bounds
         Dim drop As Point = main.TreeView1.PointToScreen(New Point(bounds.X + 5, bounds.Y + bounds.Height \ 2))
-        ' The mouse rests on the node (hover), then drags it onto the target node. The screen's pointer is
-        ' moved off the window first, so that no hover of its own names another node.
-        Cursor.Position = New Point(Screen.PrimaryScreen.Bounds.Right - 1, Screen.PrimaryScreen.Bounds.Bottom - 1)
-        Application.DoEvents()
-        GetType(TreeView).GetMethod("OnNodeMouseHover", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main.TreeView1, {New TreeNodeMouseHoverEventArgs(Node(moved))})
-        invoke("OnMouseHover", EventArgs.Empty)
+        ' The mouse rests on the node (hover), then drags it onto the target node; Mono raises a hover
+        ' over the target during the drag.
+        For Each hovered In {moved, target}
+            GetType(TreeView).GetMethod("OnNodeMouseHover", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main.TreeView1, {New TreeNodeMouseHoverEventArgs(Node(hovered))})
+        Next
         invoke("OnDragDrop", New DragEventArgs(New DataObject(Node(moved)), 0, drop.X, drop.Y, DragDropEffects.Move, DragDropEffects.Move))
         Dim now As String = target & "\" & moved.Substring(10)
         Assert.True(Directory.Exists(Folder(now)))

@@ -224,7 +224,7 @@ Partial Public Class Form1
     ''' and iconIndex. Any other node is moved into the Trash folder. In "Empty Trash" mode
     ''' everything in Trash is cleared first.
     ''' </summary>
-    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim splitStr() As String
         Dim result As Integer
         Dim parentname As String

@@ -17,7 +17,7 @@ Partial Public Class Form1
     ''' purged first; after that the selected node is either deleted for good (a child of Trash) or
     ''' moved into Trash.
     ''' </summary>
-    Private Sub DeleteContainerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteContainerToolStripMenuItem.Click
+    Private Sub DeleteContainerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteContainerToolStripMenuItem.Click, ToolStripButton6.Click
 
         'if the node they chose to delete is the Locations node then do nothing
 

@@ -17,6 +17,7 @@ Partial Public Class Form1
 
         ' The TreeView that will receive the drag 
         Dim TargetTreeView As TreeView = CType(sender, TreeView)
+        If e.Data.GetDataPresent(GetType(TreeNode)) Then sourceNode = e.Data.GetData(GetType(TreeNode))
         ' The screen coordinates of the drop (x,y) 
         Dim pt As Point = New Point(e.X, e.Y)
         ' Now change the drop screen coordinates to TreeView coordinates 
@@ -447,8 +448,8 @@ Partial Public Class Form1
 
     Private Sub TreeView1_NodeMouseHover(ByVal sender As Object, ByVal e As TreeNodeMouseHoverEventArgs) Handles TreeView1.NodeMouseHover
 
-        ' The drag source is whichever node the mouse last hovered over, not the e.Item passed to
-        ' ItemDrag, so the folder moved on drop is the one hovered before the drag began.
+        ' The drag source is the node last hovered over; a drop of a dragged node takes that node
+        ' instead, as Mono also raises hovers during the drag.
         sourceNode = e.Node
 
     End Sub
