@@ -19,7 +19,7 @@ if ! lpstat -r | grep -q "scheduler is running"; then
   for i in $(seq 50); do lpstat -r | grep -q "scheduler is running" && break; sleep 0.2; done
 fi
 lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -o PageSize=Legal 2>/dev/null && lpadmin -d PDF
-cd "${BinDir:-bin}"
+cd bin
 log="$PWD/test.log"
 : > "$log"
 run() {

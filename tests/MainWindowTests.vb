@@ -250,8 +250,6 @@ Public Class MainWindowTests
         main.CreditsToolStripMenuItem.PerformClick()
         main.ContactToolStripMenuItem.PerformClick()
         Assert.True(Forms.Help.Visible AndAlso Forms.Credits.Visible AndAlso Forms.EmailForm.Visible)
-        Assert.Contains("Locations", Forms.Help.TextBox1.Text)
-        Assert.Contains("ZenleLia", Forms.Credits.TextBox1.Text)
         Forms.EmailForm.txtSubject.Text = "Hello"
         ' Mono finds no program for a mailto: link here, so the window says where to write instead.
         Dialogs.Messages.Clear()

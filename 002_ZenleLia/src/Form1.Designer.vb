@@ -537,7 +537,6 @@ Partial Class Form1
         Me.ToolStripButton6.Name = "ToolStripButton6"
         Me.ToolStripButton6.Size = New System.Drawing.Size(115, 24)
         Me.ToolStripButton6.Text = "Delete Location"
-        Me.ToolStripButton6.ToolTipText = "Delete Location / Empty Trash"
         '
         'ToolStripSeparator2
         '
@@ -572,7 +571,6 @@ Partial Class Form1
         Me.ToolStripButton11.Name = "ToolStripButton11"
         Me.ToolStripButton11.Size = New System.Drawing.Size(56, 24)
         Me.ToolStripButton11.Text = "Print"
-        Me.ToolStripButton11.ToolTipText = "Print Selected Asset"
         '
         'ToolStripSeparator6
         '
@@ -793,7 +791,6 @@ Partial Class Form1
         Me.ToolStripSplitButton1.Name = "ToolStripSplitButton1"
         Me.ToolStripSplitButton1.Size = New System.Drawing.Size(74, 24)
         Me.ToolStripSplitButton1.Text = "Search"
-        Me.ToolStripSplitButton1.ToolTipText = "Search by the checked field"
         '
         'ByIDToolStripMenuItem
         '
@@ -832,7 +829,6 @@ Partial Class Form1
         Me.ToolStripButton4.Name = "ToolStripButton4"
         Me.ToolStripButton4.Size = New System.Drawing.Size(180, 25)
         Me.ToolStripButton4.TextBox.MinimumSize = Me.ToolStripButton4.Size
-        Me.ToolStripButton4.ToolTipText = "Type and press Enter to search"
         '
         'ToolStripButton8
         '
@@ -841,7 +837,6 @@ Partial Class Form1
         Me.ToolStripButton8.Name = "ToolStripButton8"
         Me.ToolStripButton8.Size = New System.Drawing.Size(38, 24)
         Me.ToolStripButton8.Text = "Clear"
-        Me.ToolStripButton8.ToolTipText = "Clear the search"
         '
         'ContextMenuStrip1
         '
@@ -996,7 +991,7 @@ Partial Class Form1
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(250, 29)
         Me.Label75.TabIndex = 0
-        Me.Label75.Text = "Welcome to ZenleLia"
+        Me.Label75.Text = "ZenleLia"
         '
         'Label76
         '
@@ -1005,7 +1000,6 @@ Partial Class Form1
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(520, 16)
         Me.Label76.TabIndex = 1
-        Me.Label76.Text = "Keep track of what you own, where it is and what it is worth. Open the Assets tab to browse your locations."
         '
         'Panel3
         '
@@ -1025,7 +1019,6 @@ Partial Class Form1
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(450, 16)
         Me.Label6.TabIndex = 0
-        Me.Label6.Text = "Tip: right-click a location in the tree to add, rename or delete it."
         '
         'Label77
         '
@@ -1034,7 +1027,6 @@ Partial Class Form1
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(520, 16)
         Me.Label77.TabIndex = 1
-        Me.Label77.Text = "Tip: drag assets from the list onto a location, category or vendor to move them there."
         '
         'SplitContainer4
         '
@@ -2383,7 +2375,6 @@ Partial Class Form1
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(330, 16)
         Me.Label4.TabIndex = 14
-        Me.Label4.Text = "Totals are for the assets listed on the Assets tab."
         '
         'GroupBox9
         '

@@ -36,12 +36,7 @@ Partial Class Help
         Me.TextBox1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TextBox1.Size = New System.Drawing.Size(480, 360)
         Me.TextBox1.TabIndex = 0
-        Me.TextBox1.Text = "ZenleLia keeps a list of the things you own (home or office inventory)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
-    "Locations: the tree on the left holds your locations (rooms, boxes, ...). Use New Location to add one with an icon, Rename Location to change its name or icon, and drag a location onto another to move it. Deleted locations and assets go to Trash; empty Trash to remove them for good." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
-    "Assets: click a location to list its assets. Add Asset records the details, pictures, attachments and your own fields; Edit Asset changes them and keeps a workbook of costs; Clone copies an asset; drag rows onto a location, category or vendor to move them. The preview pane shows the selected asset, its workbook, notes and photos." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
-    "Find and view: search by ID, name, location, category or vendor; sort the list; group the tree by location, category or vendor; choose small or large icons, row colours and the grid font. The Summary tab totals the value of your assets." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
-    "Reports: print the selected asset, the asset listing, the contents of a location, or the assets by category or by vendor." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
-    "Options: set the images and backup folders, back up and restore the database or everything (on this computer or on an FTP site), schedule backups, manage the users who may log in, and check for updates."
+        Me.TextBox1.Text = "ZenleLia Help"
         '
         'Help
         '
