@@ -83,9 +83,9 @@ Friend Module Assets
         Return CInt(Query("select ifnull(max(ID), 0) from assets")(0)(0))
     End Function
 
-    ' Rows of sql run on the program's database file (the file its connection string names) by sqlite3.
-    Public Function Query(ByVal sql As String) As String()()
-        Dim file As String = Text.RegularExpressions.Regex.Match(ZenleLia.My.Settings.assetsdbConnectionString, "Data Source=([^;]*)").Groups(1).Value.Replace("\", "/")
+    ' Rows of sql run by sqlite3 on a database file, by default the program's (the file its connection string names).
+    Public Function Query(ByVal sql As String, Optional ByVal file As String = Nothing) As String()()
+        If file Is Nothing Then file = Text.RegularExpressions.Regex.Match(ZenleLia.My.Settings.assetsdbConnectionString, "Data Source=([^;]*)").Groups(1).Value.Replace("\", "/")
         Dim run As New ProcessStartInfo("sqlite3", String.Format("-batch -separator ""{0}"" -newline ""{1}"" ""{2}"" ""{3}""", ChrW(31), ChrW(30), file, sql.Replace("""", "\""")))
         run.UseShellExecute = False
         run.RedirectStandardOutput = True

@@ -221,9 +221,7 @@ Public Class OptionsTests
             ZipFiles(o) ' Backup everything, behind its gate
             Dim dir = Path.Combine(root, name)
             Unzip(Path.Combine(root, "backup", "backupall.zip"), dir)
-            Using p = Process.Start(New ProcessStartInfo("sqlite3", String.Format("""{0}"" ""select username from users where username like '{1}%'""", Path.Combine(dir, "assetsdb.mdb"), id)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Assert.Equal(name, p.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Last())
-            End Using
+            Assert.Equal(name, Query("select username from users where username like '" & id & "%'", Path.Combine(dir, "assetsdb.mdb")).Last()(0))
         Next
         Query("delete from users where username like '" & id & "%'")
         Assert.Equal({"backupall.zip"}, Directory.GetFiles(Path.Combine(root, "images")).Select(AddressOf Path.GetFileName))
