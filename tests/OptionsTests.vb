@@ -228,6 +228,18 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub EachBackupDatabaseNowHoldsOnlyTheLocationsLeft()
+        Dim o = OptionsWithFolders()
+        settings.backuptointernet = "no"
+        Dim place = Locations.Folder(AddLocation(id))
+        o.zipfolders() ' Backup database now, behind its gate
+        Directory.Delete(place, True)
+        o.zipfolders()
+        Assert.DoesNotContain(Path.Combine("Locations", id), Contents(Path.Combine(root, "backup", "database.zip")))
+        Assert.Empty(Directory.GetFiles(Path.Combine(root, "images")))
+    End Sub
+
+    <Fact>
     Public Sub OnlineBackupUploadsWithProgressAndOnlineRestoreBringsItBack()
         Dim o = OptionsWithFolders()
         SetFtp(o, FreePort())

@@ -185,7 +185,7 @@ Partial Public Class options
 
                     End Try
                     Try
-                        My.Computer.FileSystem.DeleteFile(My.Settings.backupdatabaselocation & "\assetsdb.mdb", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        FileIO.FileSystem.DeleteFile(My.Settings.backupdatabaselocation & "\assetsdb.mdb", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                     Catch ex As Exception
 
                     End Try
@@ -230,7 +230,7 @@ Partial Public Class options
 
                 End Try
                 Try
-                    My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\assetsdb.mdb", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                    FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\assetsdb.mdb", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                 Catch ex As Exception
 
                 End Try
@@ -344,7 +344,7 @@ Partial Public Class options
         End If
         If My.Computer.FileSystem.FileExists(My.Settings.imagesFolder & "\backupdatabase.zip") = True Then
             Try
-                My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\backupdatabase.zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\backupdatabase.zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
             Catch ex As Exception
 
             End Try
@@ -360,7 +360,7 @@ Partial Public Class options
         locations = locations2 & "\Locations"
         If My.Computer.FileSystem.FileExists(My.Settings.imagesFolder & "\folders.zip") = True Then
             Try
-                My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\folders.zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\folders.zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
             Catch ex As Exception
 
             End Try
@@ -461,7 +461,7 @@ Partial Public Class options
         ' access code archive.
         If My.Settings.backuptointernet = "no" Then
             Try
-                My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\" & My.Settings.serial & My.Settings.accesscode & ".zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\" & My.Settings.serial & My.Settings.accesscode & ".zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
             Catch ex As Exception
 
             End Try

@@ -416,13 +416,13 @@ Partial Public Class options
         End If
 
         Try
-            My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\" & "database.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+            FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\" & "database.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
         Catch ex As Exception
 
         End Try
 
         Try
-            My.Computer.FileSystem.DeleteFile(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\temp\folders.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+            FileIO.FileSystem.DeleteFile(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\temp\folders.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
         Catch ex As Exception
 
         End Try
@@ -504,7 +504,7 @@ Partial Public Class options
         End Try
 
         Try
-            My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\" & "notes.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+            FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\" & "notes.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
         Catch ex As Exception
 
         End Try
@@ -513,7 +513,7 @@ Partial Public Class options
         ' database.zip in the images folder, which is the file onlinebackup uploads.
         If My.Settings.backuptointernet = "no" Then
             Try
-                My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\" & "database.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\" & "database.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
             Catch ex As Exception
 
             End Try

@@ -170,13 +170,13 @@ Partial Public Class options
 
                         End Try
                         Try
-                            My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\folders.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                            FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\folders.zip", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
 
                         Catch ex As Exception
 
                         End Try
                         Try
-                            My.Computer.FileSystem.DeleteFile(My.Settings.imagesFolder & "\assetsdb.mdb", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                            FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\assetsdb.mdb", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
 
 
                         Catch ex As Exception
