@@ -106,8 +106,11 @@ Public Class UpdaterTests
     End Sub
 
     <Fact>
-    Public Sub UnreachableServerLeavesWindowAtZero()
-        Dim form As Updater.Form1 = Run(3)
+    Public Sub UnreachableServerTellsAndLeavesWindowAtZero()
+        Dim form As Updater.Form1
+        Dialogs.Messages.Clear()
+        Dialogs.Answering(Sub() form = Run(3))
+        Assert.Single(Dialogs.Messages, Function(m) m.StartsWith("Form1 "))
         Assert.False(form.IsDisposed)
         Assert.Equal("0%", form.Label1.Text)
         form.Close()

@@ -28,7 +28,15 @@ Public Class Form1
             ' is multiplied by the current percentage to get the current progress amount, then the minimum value is added back.
             ProgressBar1.Value = CInt(ProgressBar1.Minimum + ((ProgressBar1.Maximum - ProgressBar1.Minimum) * e.ProgressPercentage / 100))
             Label1.Text = CStr(ProgressBar1.Value) & "%"
-            If ProgressBar1.Value = 100 Then
+        End If
+    End Sub
+    Private Sub DownloadCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        If Me.InvokeRequired Then
+            Me.Invoke(New System.ComponentModel.AsyncCompletedEventHandler(AddressOf DownloadCompleted), sender, e)
+        Else
+            If e.Error IsNot Nothing Then
+                MsgBox("Form1 " & e.Error.Message)
+            ElseIf Not e.Cancelled Then
                 Dim ver As String = ""
                 Dim latestver As String = "http://updates.example/update.txt"
                 Try
@@ -36,13 +44,16 @@ Public Class Form1
                     Dim response As WebResponse
                     request = WebRequest.Create(latestver)
                     response = CType(request.GetResponse, HttpWebResponse)
-                    Dim sReader As New StreamReader(response.GetResponseStream)
-                    ver = sReader.ReadLine
+                    Using sReader As New StreamReader(response.GetResponseStream)
+                        ver = sReader.ReadLine
+                    End Using
+                    response.Close()
                 Catch ex As Exception
                     ver = ""
                 End Try
                 appdatapath = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\ZenleLia\ZenleLia\1.0.2.0"
                 Try
+                    If String.IsNullOrEmpty(ver) Then Exit Try
                     Dim writer As New XmlTextWriter(appdatapath & "\version.xml", Nothing)
                     writer.WriteStartDocument(True)
                     writer.WriteStartElement("settings")
@@ -88,6 +99,7 @@ Public Class Form1
             wc.Credentials = New NetworkCredential(username, pwd)
         End If
 
+        AddHandler wc.DownloadFileCompleted, AddressOf DownloadCompleted
         wc.DownloadFileAsync(New Uri(uri), destFile)
 
         AddHandler wc.DownloadProgressChanged, AddressOf UpdateProgressBar
