@@ -77,6 +77,7 @@ Public Class FirstRun
                 My.Computer.FileSystem.CopyFile((Application.StartupPath & "\assetsdb.mdb"), (My.Settings.userfolder & "\assetsdb.mdb"))
 
             Catch ex As Exception
+                MsgBox("Form1 " & ex.Message)
             End Try
 
         End If
@@ -135,6 +136,7 @@ Public Class FirstRun
             Dim wr As Net.WebResponse = DirectCast(hwr11.GetResponse(), Net.HttpWebResponse)
             rd = New StreamReader(wr.GetResponseStream)
             versionstring = rd.ReadLine
+            rd.Close()
             wr.Close()
         Catch
             versionstring = ""
@@ -199,12 +201,18 @@ Public Class FirstRun
 
                 End Try
                 conn.Open()
-                da.SelectCommand.ExecuteNonQuery()
-                da.Fill(ds.Tables("users"))
-                conn.Close()
+                Try
+                    da.SelectCommand.ExecuteNonQuery()
+                    da.Fill(ds.Tables("users"))
+                Finally
+                    conn.Close()
+                End Try
                 Dim checkcount As Integer
                 Try
                     checkcount = ds.Tables("users").Rows.Count
+                    For Each r As DataRow In ds.Tables("users").Rows
+                        If CInt(r(0)) > checkcount Then checkcount = CInt(r(0))
+                    Next
                 Catch ex As Exception
                     checkcount = 0
                 End Try
@@ -226,8 +234,11 @@ Public Class FirstRun
                 ds.Tables("assets").Clear()
 
                 conn.Open()
-                da.InsertCommand.ExecuteNonQuery()
-                conn.Close()
+                Try
+                    da.InsertCommand.ExecuteNonQuery()
+                Finally
+                    conn.Close()
+                End Try
             End If
         End If
     End Sub
