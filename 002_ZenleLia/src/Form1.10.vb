@@ -53,11 +53,12 @@ Partial Public Class Form1
                     ' The list is cleared for every row, so it only ever holds the current row's
                     ' image. The key is the row index converted to text.
                     ImageList3.Images.Clear()
-                    Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(e.RowIndex).Cells(2).Value, FileMode.Open, FileAccess.Read)
-                    ImageList3.ImageSize = New Size(96, 96)
-                    ImageList3.Images.Add(e.RowIndex, Image.FromStream(fs))
-                    DataGridView1.Rows(e.RowIndex).Cells(0).Value = ImageList3.Images(ImageList3.Images.IndexOfKey(e.RowIndex))
-                    fs.Close()
+                    Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(e.RowIndex).Cells(2).Value, FileMode.Open, FileAccess.Read)
+                        ImageList3.ImageSize = New Size(96, 96)
+                        ImageList3.Images.Add(e.RowIndex, Image.FromStream(fs))
+                        DataGridView1.Rows(e.RowIndex).Cells(0).Value = ImageList3.Images(ImageList3.Images.IndexOfKey(e.RowIndex))
+                        fs.Close()
+                    End Using
 
                 Catch ex As Exception
                     ' A missing or unreadable image file gets a blank 96x96 bitmap. This also
@@ -202,13 +203,15 @@ Partial Public Class Form1
                     ' being appended.
                     ds.Tables("assets").Clear()
                     ' The connection is opened by hand, so Fill leaves it open until the Close
-                    ' below. Any exception before Close is reported by the MsgBox and leaves the
-                    ' connection open.
+                    ' below. The Close runs in a Finally, so the connection is closed even when
+                    ' an exception is reported by the MsgBox.
                     conn.Open()
-
-                    da.SelectCommand.ExecuteNonQuery()
-                    da.Fill(ds.Tables("assets"))
-                    conn.Close()
+                    Try
+                        da.SelectCommand.ExecuteNonQuery()
+                        da.Fill(ds.Tables("assets"))
+                    Finally
+                        conn.Close()
+                    End Try
                     cmd.Parameters.Clear()
                 End If
                 DataGridView1.DataSource = ds.Tables("assets")
@@ -238,10 +241,12 @@ Partial Public Class Form1
                     End Try
                     ds.Tables("assets").Clear()
                     sqlcmd.Connection.Open()
-
-                    sqlda.SelectCommand.ExecuteNonQuery()
-                    sqlda.Fill(ds.Tables("assets"))
-                    sqlcmd.Connection.Close()
+                    Try
+                        sqlda.SelectCommand.ExecuteNonQuery()
+                        sqlda.Fill(ds.Tables("assets"))
+                    Finally
+                        sqlcmd.Connection.Close()
+                    End Try
                 Else
 
                     sConn = My.Settings.assetsdbConnectionString
