@@ -26,9 +26,12 @@ Partial Public Class Form1
         End Try
         dset.Tables("assets").Clear()
         conn.Open()
-        da.SelectCommand.ExecuteNonQuery()
-        da.Fill(dset.Tables("assets"))
-        conn.Close()
+        Try
+            da.SelectCommand.ExecuteNonQuery()
+            da.Fill(dset.Tables("assets"))
+        Finally
+            conn.Close()
+        End Try
         cmd.Parameters.Clear()
 
 
@@ -56,15 +59,16 @@ Partial Public Class Form1
                 ' Photo file names sit in cells 2, 14-16 and 32-42, and captions in cells 43-56.
                 ' Any failure opening or decoding a file falls back to the placeholder image from
                 ' ImageList1.
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(2).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic1", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(43).Value
-                ' Each slot adds exactly one image to ImageList4, real or placeholder, so the
-                ' image of slot i sits at index i. Keep one Add per slot or later items show the
-                ' wrong picture.
-                TempNode(0) = New ListViewItem(img, 0)
-                TempNode(0).Tag = img
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(2).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic1", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(43).Value
+                    ' Each slot adds exactly one image to ImageList4, real or placeholder, so the
+                    ' image of slot i sits at index i. Keep one Add per slot or later items show the
+                    ' wrong picture.
+                    TempNode(0) = New ListViewItem(img, 0)
+                    TempNode(0).Tag = img
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
                 img = DataGridView1.Rows(rowindex).Cells(43).Value
@@ -76,12 +80,13 @@ Partial Public Class Form1
 
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(14).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic2", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(44).Value
-                TempNode(1) = New ListViewItem(img, 1)
-                TempNode(1).Tag = img
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(14).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic2", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(44).Value
+                    TempNode(1) = New ListViewItem(img, 1)
+                    TempNode(1).Tag = img
+                    fs.Close()
+                End Using
             Catch ex As Exception
                 img = DataGridView1.Rows(rowindex).Cells(44).Value
                 ImageList4.Images.Add("Blank", ImageList1.Images.Item(4))
@@ -89,12 +94,13 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(15).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic3", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(45).Value
-                TempNode(2) = New ListViewItem(img, 2)
-                TempNode(2).Tag = img
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(15).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic3", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(45).Value
+                    TempNode(2) = New ListViewItem(img, 2)
+                    TempNode(2).Tag = img
+                    fs.Close()
+                End Using
             Catch ex As Exception
                 ImageList4.Images.Add("Blank", ImageList1.Images.Item(4))
                 TempNode(2) = New ListViewItem("Blank", 2)
@@ -102,12 +108,13 @@ Partial Public Class Form1
 
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(16).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic4", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(46).Value
-                TempNode(3) = New ListViewItem(img, 3)
-                TempNode(3).Tag = img
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(16).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic4", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(46).Value
+                    TempNode(3) = New ListViewItem(img, 3)
+                    TempNode(3).Tag = img
+                    fs.Close()
+                End Using
             Catch ex As Exception
                 img = DataGridView1.Rows(rowindex).Cells(46).Value
                 ImageList4.Images.Add("Blank", ImageList1.Images.Item(4))
@@ -115,11 +122,12 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(32).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic5", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(47).Value
-                TempNode(4) = New ListViewItem(img, 4)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(32).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic5", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(47).Value
+                    TempNode(4) = New ListViewItem(img, 4)
+                    fs.Close()
+                End Using
             Catch ex As Exception
 
                 ImageList4.Images.Add("Blank", ImageList1.Images.Item(4))
@@ -130,11 +138,12 @@ Partial Public Class Form1
 
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(33).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic6", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(48).Value
-                TempNode(5) = New ListViewItem(img, 5)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(33).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic6", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(48).Value
+                    TempNode(5) = New ListViewItem(img, 5)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -143,11 +152,12 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(34).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic7", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(49).Value
-                TempNode(6) = New ListViewItem(img, 6)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(34).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic7", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(49).Value
+                    TempNode(6) = New ListViewItem(img, 6)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -156,11 +166,12 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(35).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic8", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(50).Value
-                TempNode(7) = New ListViewItem(img, 7)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(35).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic8", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(50).Value
+                    TempNode(7) = New ListViewItem(img, 7)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -169,11 +180,12 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(36).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic9", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(51).Value
-                TempNode(8) = New ListViewItem(img, 8)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(36).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic9", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(51).Value
+                    TempNode(8) = New ListViewItem(img, 8)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -182,11 +194,12 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(37).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic10", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(52).Value
-                TempNode(9) = New ListViewItem(img, 9)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(37).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic10", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(52).Value
+                    TempNode(9) = New ListViewItem(img, 9)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -195,11 +208,12 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(38).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic11", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(53).Value
-                TempNode(10) = New ListViewItem(img, 10)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(38).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic11", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(53).Value
+                    TempNode(10) = New ListViewItem(img, 10)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -208,11 +222,12 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(39).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic12", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(54).Value
-                TempNode(11) = New ListViewItem(img, 11)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(39).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic12", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(54).Value
+                    TempNode(11) = New ListViewItem(img, 11)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -221,11 +236,12 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(40).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic13", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(55).Value
-                TempNode(12) = New ListViewItem(img, 12)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(40).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic13", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(55).Value
+                    TempNode(12) = New ListViewItem(img, 12)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -234,11 +250,12 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(41).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic14", Image.FromStream(fs))
-                img = DataGridView1.Rows(rowindex).Cells(56).Value
-                TempNode(13) = New ListViewItem(img, 13)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(41).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic14", Image.FromStream(fs))
+                    img = DataGridView1.Rows(rowindex).Cells(56).Value
+                    TempNode(13) = New ListViewItem(img, 13)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -247,13 +264,14 @@ Partial Public Class Form1
             End Try
 
             Try
-                Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(42).Value, FileMode.Open, FileAccess.Read)
-                ImageList4.Images.Add("pic15", Image.FromStream(fs))
-                ' This caption comes from the first row of the ID query, not from the grid. When
-                ' no asset matches, Rows(0) throws and the slot becomes "Blank".
-                img = dset.Tables("assets").Rows(0).Item(56).ToString
-                TempNode(14) = New ListViewItem(img, 14)
-                fs.Close()
+                Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(rowindex).Cells(42).Value, FileMode.Open, FileAccess.Read)
+                    ImageList4.Images.Add("pic15", Image.FromStream(fs))
+                    ' This caption comes from the first row of the ID query, not from the grid. When
+                    ' no asset matches, Rows(0) throws and the slot becomes "Blank".
+                    img = dset.Tables("assets").Rows(0).Item(56).ToString
+                    TempNode(14) = New ListViewItem(img, 14)
+                    fs.Close()
+                End Using
 
             Catch ex As Exception
 
@@ -314,12 +332,12 @@ Partial Public Class Form1
 
             Try
 
-                totalValue += Convert.ToDouble(CDec(DataGridView1.Rows(i).Cells(5).Value) * CDec(DataGridView1.Rows(i).Cells(13).Value))
+                Dim rowValue As Double = Convert.ToDouble(CDec(DataGridView1.Rows(i).Cells(5).Value) * CDec(DataGridView1.Rows(i).Cells(13).Value))
+                totalValue += rowValue
 
-                ' Runs only while the running total is still zero. For example, a first row with
-                ' value 200 and quantity 0 adds 200. Once the total is non-zero, a zero-quantity
-                ' row adds nothing.
-                If totalValue = 0 Then
+                ' Runs when value times quantity is zero for this row. For example, a row with
+                ' value 200 and quantity 0 adds 200, wherever it sits in the grid.
+                If rowValue = 0 Then
                     totalValue += DataGridView1.Rows(i).Cells(5).Value
                 End If
 
@@ -336,7 +354,7 @@ Partial Public Class Form1
             Try
                 value = CDbl(DataGridView1.Rows(i).Cells(5).Value)
             Catch
-
+                value = 0
             End Try
 
             ' The comparison is strict, so ties keep the earlier row. Items worth zero or less are
@@ -354,8 +372,12 @@ Partial Public Class Form1
                     strPurchasedate = DataGridView1.Rows(i).Cells(4).Value
                     strReplacecost = DataGridView1.Rows(i).Cells(20).Value
 
-                    Dim fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(i).Cells(2).Value, FileMode.Open, FileAccess.Read)
-                    PictureBox1.BackgroundImage = Image.FromStream(fs)
+                    Using fs As New FileStream(My.Settings.imagesFolder & "\" & DataGridView1.Rows(i).Cells(2).Value, FileMode.Open, FileAccess.Read)
+                        Using src As Image = Image.FromStream(fs)
+                            If PictureBox1.BackgroundImage IsNot Nothing Then PictureBox1.BackgroundImage.Dispose()
+                            PictureBox1.BackgroundImage = New Bitmap(src)
+                        End Using
+                    End Using
                     PictureBox1.BackgroundImageLayout = ImageLayout.Stretch
                 Catch
                     PictureBox1.BackgroundImage = Nothing
