@@ -211,9 +211,12 @@ Partial Public Class Form1
 
             printalldataset.Tables("assets").Clear()
             conn.Open()
-            da.SelectCommand.ExecuteNonQuery()
-            da.Fill(printalldataset.Tables("assets"))
-            conn.Close()
+            Try
+                da.SelectCommand.ExecuteNonQuery()
+                da.Fill(printalldataset.Tables("assets"))
+            Finally
+                conn.Close()
+            End Try
             pagecount = printalldataset.Tables("assets").Rows.Count
             maxpage = pagecount
             PrintDocument2.DefaultPageSettings.Margins.Right = 20000
