@@ -155,7 +155,7 @@ Partial Public Class Form1
                     da.InsertCommand.ExecuteNonQuery()
                     conn.Close()
                 Catch ex As Exception
-
+                    conn.Close()
                 End Try
 
 
@@ -259,6 +259,7 @@ Partial Public Class Form1
                         da.InsertCommand.ExecuteNonQuery()
                         conn.Close()
                     Catch ex As Exception
+                        conn.Close()
                         MsgBox(ex.Message)
                     End Try
                 Next
@@ -305,14 +306,18 @@ Partial Public Class Form1
         If TabControl1.SelectedIndex = e.Index Then
             tabBrush = New SolidBrush(Color.WhiteSmoke)
             currentTab.FillRectangle(tabBrush, e.Bounds)
+            tabBrush.Dispose()
             tabBrush = New SolidBrush(Color.Black)
             currentTab.DrawString(str, tabfont, tabBrush, rect, stringF)
         Else
             tabBrush = New SolidBrush(Color.WhiteSmoke)
             currentTab.FillRectangle(tabBrush, e.Bounds)
+            tabBrush.Dispose()
             tabBrush = New SolidBrush(Color.Black)
             currentTab.DrawString(str, TabControl1.Font, tabBrush, rect, stringF)
         End If
+        tabBrush.Dispose()
+        tabfont.Dispose()
     End Sub
 
     ''' <summary>
