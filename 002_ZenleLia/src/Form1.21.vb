@@ -166,6 +166,7 @@ Partial Public Class Form1
                     da.InsertCommand.ExecuteNonQuery()
                     conn.Close()
                 Catch ex As Exception
+                    conn.Close()
                 End Try
 
                 Dim ds_worbook As New DataSet
@@ -277,6 +278,7 @@ Partial Public Class Form1
                         da.InsertCommand.ExecuteNonQuery()
                         conn.Close()
                     Catch ex As Exception
+                        conn.Close()
                         MsgBox(ex.Message)
                     End Try
 
