@@ -64,11 +64,12 @@ Partial Public Class Form1
 
             For Each dir As String In a
 
-                Dim fs As New FileStream(dir, FileMode.Open, FileAccess.Read)
-                Dim img As Image
-                img = System.Drawing.Image.FromStream(fs)
-                ImageList1.Images.Add(img)
-                fs.Close()
+                Using fs As New FileStream(dir, FileMode.Open, FileAccess.Read)
+                    Dim img As Image
+                    img = System.Drawing.Image.FromStream(fs)
+                    ImageList1.Images.Add(img)
+                    fs.Close()
+                End Using
             Next
 
         Catch ex As Exception
