@@ -21,8 +21,8 @@ Partial Public Class Form1
         PictureBox10.Parent = PictureBox2
         PictureBox11.Parent = PictureBox2
 
-        PictureBox10.SetBounds(PictureBox2.Right - 70, PictureBox10.Location.Y, PictureBox10.Width, PictureBox10.Height)
-        PictureBox11.SetBounds(PictureBox2.Right - 45, PictureBox11.Location.Y, PictureBox11.Width, PictureBox11.Height)
+        PictureBox10.SetBounds(PictureBox2.Width - 70, PictureBox10.Location.Y, PictureBox10.Width, PictureBox10.Height)
+        PictureBox11.SetBounds(PictureBox2.Width - 45, PictureBox11.Location.Y, PictureBox11.Width, PictureBox11.Height)
 
         ' With OwnerDrawFixed, tab headers are painted only by a DrawItem handler.
         Me.TabControl1.DrawMode = TabDrawMode.OwnerDrawFixed
@@ -42,90 +42,95 @@ Partial Public Class Form1
             Try
                 ' The backup is written only when the file is missing, so later changes to these
                 ' settings are not copied into it. With a Nothing encoding the writer uses UTF-8.
-                Dim myxmlTextWriter As New XmlTextWriter(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\bkpsettings.xml", Nothing)
+                Using myxmlTextWriter As New XmlTextWriter(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\bkpsettings.xml", Nothing)
 
-                ' Start writing the documnet.
-                myxmlTextWriter.WriteStartDocument(True)
-                ' Write the root element.
-                myxmlTextWriter.WriteStartElement("settings")
-                myxmlTextWriter.WriteStartElement("imagesFolder")
+                    ' Start writing the documnet.
+                    myxmlTextWriter.WriteStartDocument(True)
+                    ' Write the root element.
+                    myxmlTextWriter.WriteStartElement("settings")
+                    myxmlTextWriter.WriteStartElement("imagesFolder")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Settings.imagesFolder)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Settings.imagesFolder)
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("serial")
+                    myxmlTextWriter.WriteStartElement("serial")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Settings.serial)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Settings.serial)
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("accesscode")
+                    myxmlTextWriter.WriteStartElement("accesscode")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Settings.accesscode)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Settings.accesscode)
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("applicationdatapath")
+                    myxmlTextWriter.WriteStartElement("applicationdatapath")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData)
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("localdatabaselocation")
+                    myxmlTextWriter.WriteStartElement("localdatabaselocation")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Settings.localdatabaselocation)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Settings.localdatabaselocation)
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("backupdatabaselocation")
+                    myxmlTextWriter.WriteStartElement("backupdatabaselocation")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Settings.backupdatabaselocation)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Settings.backupdatabaselocation)
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("kindofbackup")
+                    myxmlTextWriter.WriteStartElement("kindofbackup")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString("local all")
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString("local all")
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("ftpusername")
+                    myxmlTextWriter.WriteStartElement("ftpusername")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Settings.ftpusername)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Settings.ftpusername)
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("ftpsite")
+                    myxmlTextWriter.WriteStartElement("ftpsite")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Settings.ftpsite)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Settings.ftpsite)
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("ftpfolder")
+                    myxmlTextWriter.WriteStartElement("ftpfolder")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Settings.ftpfolder)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Settings.ftpfolder)
+                    myxmlTextWriter.WriteEndElement()
 
-                myxmlTextWriter.WriteStartElement("ftppassword")
+                    myxmlTextWriter.WriteStartElement("ftppassword")
 
-                ' Write text in the xml tag.
-                myxmlTextWriter.WriteString(My.Settings.ftppassword)
-                myxmlTextWriter.WriteEndElement()
+                    ' Write text in the xml tag.
+                    myxmlTextWriter.WriteString(My.Settings.ftppassword)
+                    myxmlTextWriter.WriteEndElement()
 
-                ' Close root element.
-                myxmlTextWriter.WriteEndElement()
+                    ' Close root element.
+                    myxmlTextWriter.WriteEndElement()
 
-                ' Ends the document.
-                myxmlTextWriter.WriteEndDocument()
+                    ' Ends the document.
+                    myxmlTextWriter.WriteEndDocument()
 
-                ' close the Xml Writer.
-                myxmlTextWriter.Close()
+                    ' close the Xml Writer.
+                    myxmlTextWriter.Close()
+                End Using
 
             Catch ex As Exception
                 ' A failure here only shows a message box, and loading carries on without the
                 ' backup file.
+                Try
+                    File.Delete(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\bkpsettings.xml")
+                Catch
+                End Try
                 MsgBox("Form1 " + ex.Message)
             End Try
         End If
@@ -189,6 +194,8 @@ Partial Public Class Form1
             End If
             DataGridView1.DataSource = ds.Tables("assets")
         Catch ex As Exception
+        Finally
+            conn.Close()
         End Try
 
         iconViewbool = My.Settings.iconView
@@ -315,6 +322,12 @@ Partial Public Class Form1
     End Sub
     Sub filltreeview()
 
+        Dim snodePath As String = Nothing
+        Try
+            snodePath = snode.FullPath
+        Catch ex As Exception
+        End Try
+
         Try
             TreeView1.Nodes.Clear()
         Catch ex As Exception
@@ -430,11 +443,15 @@ Partial Public Class Form1
 
             End Try
             ds.Tables("assets").Clear()
-            ' Open and Fill are outside any Try here, so a database error leaves this method.
-            conn.Open()
-            da.SelectCommand.ExecuteNonQuery()
-            da.Fill(ds.Tables("assets"))
-            conn.Close()
+            ' A database error here leaves the vendor list empty.
+            Try
+                conn.Open()
+                da.SelectCommand.ExecuteNonQuery()
+                da.Fill(ds.Tables("assets"))
+            Catch ex As Exception
+            Finally
+                conn.Close()
+            End Try
             Dim rowcount As Integer = ds.Tables("assets").Rows.Count
 
             TreeView1.Nodes.Add("Vendors", "Vendors")
@@ -465,14 +482,29 @@ Partial Public Class Form1
 
 
         Try
-            ' This restores the node held in snode after the tree has been rebuilt.
-            TreeView1.SelectedNode = snode
+            ' This restores the node at snode's path after the tree has been rebuilt.
+            If snodePath IsNot Nothing Then
+                Dim restored As TreeNode = findNodeByPath(TreeView1.Nodes, snodePath)
+                If restored IsNot Nothing Then
+                    TreeView1.SelectedNode = restored
+                    snode = restored
+                End If
+            End If
         Catch ex As Exception
         End Try
         checktrash()
 
 
     End Sub
+
+    Private Function findNodeByPath(ByVal nodes As TreeNodeCollection, ByVal path As String) As TreeNode
+        For Each n As TreeNode In nodes
+            If n.FullPath = path Then Return n
+            Dim found As TreeNode = findNodeByPath(n.Nodes, path)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
 
 
 End Class
