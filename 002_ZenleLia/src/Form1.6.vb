@@ -76,6 +76,7 @@ Partial Public Class Form1
                             conn.Close()
 
                         Catch ex As Exception
+                            conn.Close()
 
                         End Try
 
@@ -393,47 +394,42 @@ Partial Public Class Form1
 
                     My.Computer.FileSystem.DeleteDirectory(My.Settings.userfolder & "\Trash\" & TreeView1.SelectedNode.Text, FileIO.DeleteDirectoryOption.DeleteAllContents)
 
-                    ' The DELETE depends only on the selected node, so it runs once per selected
-                    ' grid row. With no grid row selected, no asset rows are deleted here.
-                    For qq As Integer = 0 To DataGridView1.SelectedRows.Count - 1
-                        Dim ttt As Integer = DataGridView1.SelectedRows(qq).Index
 
-                        ' When useserver is "yes", this branch deletes only the folder and changes
-                        ' nothing in the database.
-                        If My.Settings.useserver = "yes" Then
-                        Else
-                            SQLStr = "DELETE FROM assets WHERE location like '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
+                    ' When useserver is "yes", this branch deletes only the folder and changes
+                    ' nothing in the database.
+                    If My.Settings.useserver = "yes" Then
+                    Else
+                        SQLStr = "DELETE FROM assets WHERE location = '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
 
-                            sPath = initPath
-                            sConn = My.Settings.assetsdbConnectionString
+                        sPath = initPath
+                        sConn = My.Settings.assetsdbConnectionString
 
 
-                            conn.ConnectionString = sConn
-                            cmd.Connection = conn
-                            cmd.CommandType = CommandType.Text
-                            cmd.CommandText = SQLStr
+                        conn.ConnectionString = sConn
+                        cmd.Connection = conn
+                        cmd.CommandType = CommandType.Text
+                        cmd.CommandText = SQLStr
 
-                            da.DeleteCommand = cmd
-                            Try
-                                ds.Tables.Add("assets")
-                            Catch ex As Exception
+                        da.DeleteCommand = cmd
+                        Try
+                            ds.Tables.Add("assets")
+                        Catch ex As Exception
 
-                            End Try
+                        End Try
 
-                            ds.Tables("assets").Clear()
-                            conn.Open()
-                            da.DeleteCommand.ExecuteNonQuery()
-                            da.Fill(ds.Tables("assets"))
-                            conn.Close()
-                        End If
+                        ds.Tables("assets").Clear()
+                        conn.Open()
+                        da.DeleteCommand.ExecuteNonQuery()
+                        da.Fill(ds.Tables("assets"))
+                        conn.Close()
+                    End If
 
 
-                    Next
 
 
                     If My.Settings.useserver = "yes" Then
                     Else
-                        SQLStr = "DELETE FROM iconIndex WHERE location like '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
+                        SQLStr = "DELETE FROM iconIndex WHERE location = '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
 
                         sPath = initPath
                         sConn = My.Settings.assetsdbConnectionString
