@@ -225,9 +225,12 @@ Partial Public Class Form1
         ds.Tables("workbook").Clear()
 
         conn.Open()
-        da.SelectCommand.ExecuteNonQuery()
-        da.Fill(ds.Tables("workbook"))
-        conn.Close()
+        Try
+            da.SelectCommand.ExecuteNonQuery()
+            da.Fill(ds.Tables("workbook"))
+        Finally
+            conn.Close()
+        End Try
 
         Try
             DataGridView2.DataSource = ds.Tables("workbook")
@@ -399,9 +402,12 @@ Partial Public Class Form1
                 End Try
                 ds.Tables("assets").Clear()
                 sqlcmd.Connection.Open()
-                sqlda.SelectCommand.ExecuteNonQuery()
-                sqlda.Fill(ds.Tables("assets"))
-                sqlcmd.Connection.Close()
+                Try
+                    sqlda.SelectCommand.ExecuteNonQuery()
+                    sqlda.Fill(ds.Tables("assets"))
+                Finally
+                    sqlcmd.Connection.Close()
+                End Try
             Else
 
                 sPath = initPath
