@@ -70,8 +70,11 @@ Partial Public Class NewAsset
             ' The image is drawn one pixel past each edge so the scaled picture fills the last row
             ' and column of the 224x224 bitmap.
             grph.DrawImage(previousImage, 0, 0, image1.Width + 1, image1.Height + 1)
+            grph.Dispose()
+            previousImage.Dispose()
 
             picturebox.Image = image1
+            pictures(0).Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -115,50 +118,44 @@ Partial Public Class NewAsset
                 ' icon rows; any other location is only moved into Trash.
                 If previousParent = "Trash" Then
                     My.Computer.FileSystem.DeleteDirectory(My.Settings.userfolder & "\Trash\" & TreeView1.SelectedNode.Text, FileIO.DeleteDirectoryOption.DeleteAllContents)
-                    Dim iSelectedItemsCount = Form1.DataGridView1.SelectedRows.Count
-                    ' The asset delete runs once for each row selected in the main form's grid, so
-                    ' with no rows selected no asset rows are removed.
-                    For dresult = 0 To (iSelectedItemsCount - 1)
-                        Dim iSelectedIndex = Form1.DataGridView1.SelectedRows(dresult).Index
-                        If My.Settings.useserver = "yes" Then
-                            sqlconn = New SqlClient.SqlConnection(My.Settings.sqlserverconnectionstring)
-                            ' Quotes in the node text are doubled to keep the SQL literal intact;
-                            ' the match uses LIKE, not =.
-                            sqlstr = "DELETE FROM assets WHERE location like '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
-                            sqlcmd = New SqlClient.SqlCommand(sqlstr, sqlconn)
-                            sqlda.DeleteCommand = sqlcmd
-                            Try
-                                ds.Tables.Add("assets")
-                            Catch ex As Exception
-                            End Try
-                            ds.Tables("assets").Clear()
-                            sqlcmd.Connection.Open()
-                            sqlda.DeleteCommand.ExecuteNonQuery()
-                            sqlcmd.Connection.Close()
-                        Else
-                            sqlstr = "DELETE FROM assets WHERE location like '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
-                            sPath = initPath
-                            sConn = My.Settings.assetsdbConnectionString
-                            conn.ConnectionString = sConn
-                            cmd.Connection = conn
-                            cmd.CommandType = CommandType.Text
-                            cmd.CommandText = sqlstr
-                            da.DeleteCommand = cmd
-                            Try
-                                ds.Tables.Add("assets")
-                            Catch ex As Exception
-
-                            End Try
-                            ds.Tables("assets").Clear()
-                            conn.Open()
-                            da.DeleteCommand.ExecuteNonQuery()
-                            da.Fill(ds.Tables("assets"))
-                            conn.Close()
-                        End If
-                    Next dresult
                     If My.Settings.useserver = "yes" Then
                         sqlconn = New SqlClient.SqlConnection(My.Settings.sqlserverconnectionstring)
-                        sqlstr = "DELETE FROM iconIndex WHERE location like '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
+                        ' Quotes in the node text are doubled to keep the SQL literal intact;
+                        ' the match is exact, using =.
+                        sqlstr = "DELETE FROM assets WHERE location = '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
+                        sqlcmd = New SqlClient.SqlCommand(sqlstr, sqlconn)
+                        sqlda.DeleteCommand = sqlcmd
+                        Try
+                            ds.Tables.Add("assets")
+                        Catch ex As Exception
+                        End Try
+                        ds.Tables("assets").Clear()
+                        sqlcmd.Connection.Open()
+                        sqlda.DeleteCommand.ExecuteNonQuery()
+                        sqlcmd.Connection.Close()
+                    Else
+                        sqlstr = "DELETE FROM assets WHERE location = '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
+                        sPath = initPath
+                        sConn = My.Settings.assetsdbConnectionString
+                        conn.ConnectionString = sConn
+                        cmd.Connection = conn
+                        cmd.CommandType = CommandType.Text
+                        cmd.CommandText = sqlstr
+                        da.DeleteCommand = cmd
+                        Try
+                            ds.Tables.Add("assets")
+                        Catch ex As Exception
+
+                        End Try
+                        ds.Tables("assets").Clear()
+                        conn.Open()
+                        da.DeleteCommand.ExecuteNonQuery()
+                        da.Fill(ds.Tables("assets"))
+                        conn.Close()
+                    End If
+                    If My.Settings.useserver = "yes" Then
+                        sqlconn = New SqlClient.SqlConnection(My.Settings.sqlserverconnectionstring)
+                        sqlstr = "DELETE FROM iconIndex WHERE location = '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
                         sqlcmd = New SqlClient.SqlCommand(sqlstr, sqlconn)
                         sqlda.DeleteCommand = sqlcmd
                         Try
@@ -170,7 +167,7 @@ Partial Public Class NewAsset
                         sqlda.DeleteCommand.ExecuteNonQuery()
                         sqlcmd.Connection.Close()
                     Else
-                        sqlstr = "DELETE FROM iconIndex WHERE location like '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
+                        sqlstr = "DELETE FROM iconIndex WHERE location = '" & Replace(TreeView1.SelectedNode.Text, "'", "''") & "'"
                         sPath = initPath
                         sConn = My.Settings.assetsdbConnectionString
                         conn.ConnectionString = sConn
@@ -236,8 +233,8 @@ Partial Public Class NewAsset
 
 
     ''' <summary>
-    ''' The node being moved comes from sourceNode, which NodeMouseHover sets, not from the dragged
-    ''' item, so the last node hovered before the drag is the one moved.
+    ''' The node being moved is the dragged item carried in the drag data, which is stored in
+    ''' sourceNode before it is selected.
     ''' </summary>
     Private Sub TreeView1_DragDrop(sender As Object, e As DragEventArgs)
         Dim point1 As Point
@@ -247,6 +244,7 @@ Partial Public Class NewAsset
         point1 = CType(sender, TreeView).PointToClient(p)
 
         destinationnode = CType(sender, TreeView).GetNodeAt(point1)
+        sourceNode = CType(e.Data.GetData(GetType(TreeNode)), TreeNode)
         TreeView1.Focus()
         TreeView1.SelectedNode = sourceNode
         Try
@@ -259,7 +257,7 @@ Partial Public Class NewAsset
         Try
             dest = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\" & destinationnode.FullPath & "\" & TreeView1.SelectedNode.Text
         Catch ex As Exception
-
+            Exit Sub
         End Try
         Me.Refresh()
         ' The root "Locations" and the "Trash" node stay in place; a failed move (for example,
@@ -333,7 +331,7 @@ Partial Public Class NewAsset
         renameListviewitems()
     End Sub
     Public Sub loadfromfile()
-        ' The 15-photo limit is checked only before the dialog opens.
+        ' The 15-photo limit is checked before the dialog opens and bounds how many files are added.
         If ListView1.Items.Count < 15 Then
 
 
@@ -344,16 +342,20 @@ Partial Public Class NewAsset
                     Dim lengthOfFileArray = OpenFileDialog1.FileNames.Length
                     Dim i As Integer
                     FileNames = OpenFileDialog1.FileNames
-                    ' The loop reads up to 15 chosen files; when fewer were picked, indexing past
+                    ' The loop reads only as many chosen files as the list has free slots of 15;
+                    ' when fewer were picked, indexing past
                     ' the last name throws and the Catch ends the loop, so pictureNumber counts
                     ' only the images added.
-                    For i = 0 To 14
+                    For i = 0 To 14 - ListView1.Items.Count
                         If i <= 14 Then
                             Dim FileStream = New System.IO.FileStream( _
                             FileNames(i), IO.FileMode.Open, IO.FileAccess.Read)
-                            Dim returnImage As Image = _
-                            System.Drawing.Image.FromStream(FileStream)
-                            FileStream.Close()
+                            Dim returnImage As Image
+                            Try
+                                returnImage = System.Drawing.Image.FromStream(FileStream)
+                            Finally
+                                FileStream.Close()
+                            End Try
 
                             Dim lastitem = ListView1.Items.Count
                             ' The full file path is the ImageList key and also goes into Tag and
@@ -436,8 +438,9 @@ Partial Public Class NewAsset
             Dim FileStream = New System.IO.FileStream( _
            CStr(ListView1.SelectedItems(0).Tag), IO.FileMode.Open, IO.FileAccess.Read)
 
-            PictureBox16.BackgroundImage = _
-            System.Drawing.Image.FromStream(FileStream)
+            Using sourceImage As Image = System.Drawing.Image.FromStream(FileStream)
+                PictureBox16.BackgroundImage = New Bitmap(sourceImage)
+            End Using
             FileStream.Close()
             Label18.Text = "Image " & (ListView1.SelectedItems(0).Index + 1) & " Description"
 
@@ -520,7 +523,7 @@ Partial Public Class NewAsset
                 pictureImages(i) = ""
             End Try
         Next i
-        Dim y As Integer = 100
+        Dim y As Integer = 0
         ' Doubling single quotes keeps user text from ending the SQL string literal.
         Dim sqlText = Function(value As String) Replace(value, "'", "''")
         For iCounter = 0 To y
@@ -635,6 +638,7 @@ Partial Public Class NewAsset
             End Try
 
         Next iCounter
+        cmd.Connection.Close()
     End Sub
 
 End Class
