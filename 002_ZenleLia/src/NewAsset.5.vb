@@ -274,11 +274,14 @@ Partial Public Class NewAsset
         ds.Tables("assets").Clear()
 
         conn.Open()
-        ' Fill runs the select again. The connection is already open, so Fill leaves it open, and
-        ' the Close below must stay.
-        da.SelectCommand.ExecuteNonQuery()
-        da.Fill(ds.Tables("assets"))
-        conn.Close()
+        Try
+            ' Fill runs the select again. The connection is already open, so Fill leaves it open, and
+            ' the Close below must stay.
+            da.SelectCommand.ExecuteNonQuery()
+            da.Fill(ds.Tables("assets"))
+        Finally
+            conn.Close()
+        End Try
 
         Try
             ' With no trashed rows, Rows(0) throws, and the catch is what marks the trash empty. A
@@ -296,17 +299,19 @@ Partial Public Class NewAsset
         End Try
 
         ' Runs after the database check, so a trashed folder can turn an empty result back to yes;
-        ' this loop never sets no. GetDirectories throws if the Trash folder does not exist.
+        ' this loop never sets no. A missing Trash folder is skipped, as it holds no items.
         Dim DirInfo As New DirectoryInfo(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\Trash")
         Dim Dir As DirectoryInfo
-        For Each Dir In DirInfo.GetDirectories()
-            ' A directory name is never empty, so any subdirectory marks the trash as holding
-            ' items.
-            If Dir.Name <> "" Then
-                My.Settings.itemintrash = "yes"
-                TreeView1.Nodes(1).ImageIndex = 2
-                TreeView1.Nodes(1).SelectedImageIndex = 2
-            End If
-        Next
+        If DirInfo.Exists Then
+            For Each Dir In DirInfo.GetDirectories()
+                ' A directory name is never empty, so any subdirectory marks the trash as holding
+                ' items.
+                If Dir.Name <> "" Then
+                    My.Settings.itemintrash = "yes"
+                    TreeView1.Nodes(1).ImageIndex = 2
+                    TreeView1.Nodes(1).SelectedImageIndex = 2
+                End If
+            Next
+        End If
     End Sub
 End Class
