@@ -316,7 +316,7 @@ Partial Class NewAsset
         Me.TreeView1.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TreeView1.HideSelection = False
         Me.TreeView1.HotTracking = True
-        Me.TreeView1.ImageKey = "home.PNG"
+        Me.TreeView1.ImageKey = "homeicon.png"
         Me.TreeView1.ImageList = Me.ImageList1
         Me.TreeView1.Location = New System.Drawing.Point(3, 20)
         Me.TreeView1.Name = "TreeView1"
