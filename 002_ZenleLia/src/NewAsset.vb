@@ -100,14 +100,15 @@ Partial Public Class NewAsset
             ' The Try wraps the whole loop, so the first file that fails to load ends the loop and
             ' the files after it are not added.
             For Each tmp As String In countResults
-                Dim fs As New System.IO.FileStream(tmp, IO.FileMode.Open, IO.FileAccess.Read)
-                Dim imgPic As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
-                ImageList1.Images.Add(imgPic)
-                fs.Close()
+                Using fs As New System.IO.FileStream(tmp, IO.FileMode.Open, IO.FileAccess.Read)
+                    Dim imgPic As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                    ImageList1.Images.Add(imgPic)
+                End Using
             Next
         Catch ex As Exception
         End Try
         ListView1.Clear()
+        RenameNewAssetLocation.ListView1.Items.Clear()
         For i As Integer = 0 To ImageList1.Images.Count - 1
             ' Item i names image index i, so the picker lists the icons in the same order as
             ' ImageList1.
@@ -133,9 +134,12 @@ Partial Public Class NewAsset
             Catch ex As Exception
             End Try
             conn.Open()
-            da.SelectCommand.ExecuteNonQuery()
-            da.Fill(ds.Tables("userfields"))
-            conn.Close()
+            Try
+                da.SelectCommand.ExecuteNonQuery()
+                da.Fill(ds.Tables("userfields"))
+            Finally
+                conn.Close()
+            End Try
             Me.DataGridView1.DataSource = ds.Tables("userfields")
         Catch ex As Exception
         End Try
