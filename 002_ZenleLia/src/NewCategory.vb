@@ -179,14 +179,14 @@ Public Class newCategory
             End If
             sPath = Form1.initPath
             sConn = My.Settings.assetsdbConnectionString
-            sqlstr = "delete * from categories where categoryName like ?"
+            sqlstr = "delete * from categories where categoryName = ?"
             conn.ConnectionString = sConn
             cmd.Connection = conn
             cmd.CommandType = CommandType.Text
             cmd.CommandText = sqlstr
             cmd.Parameters.Clear()
-            ' Selecting "Tools" binds the pattern "%Tools".
-            cmd.Parameters.AddWithValue("@categoryName", "%" & ListBox1.SelectedItem.ToString())
+            ' Selecting "Tools" binds the name "Tools".
+            cmd.Parameters.AddWithValue("@categoryName", ListBox1.SelectedItem.ToString())
             da.DeleteCommand = cmd
 
             Try
@@ -196,9 +196,12 @@ Public Class newCategory
             End Try
 
             conn.Open()
-            ' Unlike the insert, a delete error is not caught here and leaves the connection open.
-            da.DeleteCommand.ExecuteNonQuery()
-            conn.Close()
+            ' Unlike the insert, a delete error is not caught here, but the connection is still closed.
+            Try
+                da.DeleteCommand.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
             cmd.Parameters.Clear()
         End If
         fillListview()
