@@ -78,9 +78,12 @@ Public Class NewLocation
 
             End Try
             objDataSet.Tables("iconIndex").Clear()
-            cmd1.Connection.Open()
-            da1.InsertCommand.ExecuteNonQuery()
-            cmd1.Connection.Close()
+            Try
+                cmd1.Connection.Open()
+                da1.InsertCommand.ExecuteNonQuery()
+            Finally
+                cmd1.Connection.Close()
+            End Try
         Else
             Dim strSQL As String
             sPath = Me.initPath
@@ -101,9 +104,12 @@ Public Class NewLocation
 
             End Try
             objDataSet.Tables("iconIndex").Clear()
-            cn.Open()
-            objDataAdapter.InsertCommand.ExecuteNonQuery()
-            cn.Close()
+            Try
+                cn.Open()
+                objDataAdapter.InsertCommand.ExecuteNonQuery()
+            Finally
+                cn.Close()
+            End Try
         End If
 
         ' The other windows' trees are rebuilt so the new folder appears in them.
@@ -158,6 +164,9 @@ Public Class NewLocation
                 ' present, "box.png" is copied as "3box.png".
                 val += 1
             Next
+            While My.Computer.FileSystem.FileExists(My.Settings.imagesFolder + "\Icons" + "\" & val & OpenFileDialog1.SafeFileName)
+                val += 1
+            End While
             Try
                 My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, (My.Settings.imagesFolder + "\Icons" + "\" & val & OpenFileDialog1.SafeFileName))
             Catch ex As Exception
@@ -194,12 +203,16 @@ Public Class NewLocation
             Dim strle As String
             For Each strle In filescount
                 Dim fs As New System.IO.FileStream(strle, IO.FileMode.Open, IO.FileAccess.Read)
-                Dim img As Image = Image.FromStream(fs)
+                Try
+                    Dim img As Image = Image.FromStream(fs)
 
-                ImageList1.Images.Add(img)
-                fs.Close()
-                imagename(picscount) = strle
-                picscount = picscount + 1
+                    ImageList1.Images.Add(img)
+                    imagename(picscount) = strle
+                    picscount = picscount + 1
+                Catch ex As Exception
+                Finally
+                    fs.Close()
+                End Try
 
             Next
         Catch ex As Exception
@@ -245,6 +258,7 @@ Public Class NewLocation
                         ListView1.SelectedItems(0).Remove()
                         ImageList1.Images.RemoveAt(img)
                         PictureBox1.Image = Nothing
+                        customlistviewicons()
                     Catch ex As Exception
 
                     End Try
