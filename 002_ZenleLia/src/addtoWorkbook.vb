@@ -34,8 +34,8 @@ Public Class addtoWorkbook
         ' OleDb database.
         If My.Settings.useserver = "yes" Then
             sqlconn = New SqlClient.SqlConnection(My.Settings.sqlserverconnectionstring)
-            ' The query uses LIKE, so % or _ in the asset ID also match other assets' rows.
-            sqlstr = "select * from workbook where assetID like @assetID order by id desc"
+            ' The query matches the asset ID exactly.
+            sqlstr = "select * from workbook where assetID = @assetID order by id desc"
             sqlcmd = New SqlClient.SqlCommand(sqlstr, sqlconn)
             sqlcmd.Parameters.AddWithValue("@assetID", editAsset.txtID.Text)
             sqlda.SelectCommand = sqlcmd
@@ -69,9 +69,12 @@ Public Class addtoWorkbook
             Try : ds.Tables.Add("workbook") : Catch ex As Exception : End Try
             ds.Tables("workbook").Clear()
             sqlcmd.Connection.Open()
-            sqlda.InsertCommand.ExecuteNonQuery()
-            sqlda.Fill(ds.Tables("workbook"))
-            sqlcmd.Connection.Close()
+            Try
+                sqlda.InsertCommand.ExecuteNonQuery()
+                sqlda.Fill(ds.Tables("workbook"))
+            Finally
+                sqlcmd.Connection.Close()
+            End Try
         Else
             sconn = My.Settings.assetsdbConnectionString
             conn.ConnectionString = CStr(sconn)
@@ -85,9 +88,12 @@ Public Class addtoWorkbook
             Try : ds.Tables.Add("workbook") : Catch ex As Exception : End Try
             ds.Tables("workbook").Clear()
             conn.Open()
-            da.SelectCommand.ExecuteNonQuery()
-            da.Fill(ds.Tables("workbook"))
-            conn.Close()
+            Try
+                da.SelectCommand.ExecuteNonQuery()
+                da.Fill(ds.Tables("workbook"))
+            Finally
+                conn.Close()
+            End Try
             Try
                 index = ds.Tables("workbook").Rows(0).Item(0)
             Catch ex As Exception
@@ -110,8 +116,11 @@ Public Class addtoWorkbook
             Try : ds.Tables.Add("workbook") : Catch ex As Exception : End Try
             ds.Tables("workbook").Clear()
             conn.Open()
-            da.InsertCommand.ExecuteNonQuery()
-            conn.Close()
+            Try
+                da.InsertCommand.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
 
         End If
         If My.Settings.useserver = "yes" Then
