@@ -31,10 +31,9 @@ Public Class deleteAsset
         For count = 0 To Form1.DataGridView1.SelectedRows.Count - 1
             Dim value As Integer = Form1.DataGridView1.SelectedRows(count).Index
             Dim assetID As Integer = Form1.DataGridView1.Rows(value).Cells(1).Value
-            ' This is decided per row from column 12, not from the current node. Under the
-            ' "Locations" node a row already in Trash is deleted for good, even though the dialog
-            ' says "Send to Trash?".
-            If Form1.DataGridView1.Rows(value).Cells(12).Value = "Trash" Then
+            ' This is decided per row from column 12 and the current node. A row already in Trash
+            ' is deleted for good only from the Trash node, matching the dialog text there.
+            If Form1.DataGridView1.Rows(value).Cells(12).Value = "Trash" AndAlso Form1.strNode = "Trash" Then
                 ' With useserver set to "yes", no database rows are removed, but the image files
                 ' below are still deleted when the box is checked.
                 If My.Settings.useserver = "yes" Then
@@ -68,6 +67,8 @@ Public Class deleteAsset
                         conn.Close()
                     Catch ex As Exception
                         MsgBox(ex.Message)
+                    Finally
+                        conn.Close()
                     End Try
                     Try
                         sqlstr = "DELETE FROM userfields WHERE assetid like '" & assetID & "'"
@@ -102,9 +103,12 @@ Public Class deleteAsset
                     cmd.CommandText = sqlstr
                     da.DeleteCommand = cmd
 
-                    conn.Open()
-                    da.DeleteCommand.ExecuteNonQuery()
-                    conn.Close()
+                    Try
+                        conn.Open()
+                        da.DeleteCommand.ExecuteNonQuery()
+                    Finally
+                        conn.Close()
+                    End Try
 
                     sqlstr = "DELETE FROM workbook WHERE assetId like '" & assetID & "'"
                     sPath = initpath
