@@ -76,7 +76,7 @@ Public Class editWorkbook
         txtdescription.Text = txtDescr
 
         Try
-            Dim txtCost As String = My.Forms.editAsset.DataGridView1.Rows(My.Forms.editAsset.rowindex).Cells(3).Value
+            Dim txtCost As String = Convert.ToString(My.Forms.editAsset.DataGridView1.Rows(My.Forms.editAsset.rowindex).Cells(3).Value)
             txtValue.Text = txtCost
 
             Dim txtdate1 As String = My.Forms.editAsset.DataGridView1.Rows(My.Forms.editAsset.rowindex).Cells(1).Value
@@ -187,7 +187,7 @@ Public Class editWorkbook
         If Double.TryParse(txtValue.Text, stData) Then
 
         Else
-            If txtValue.Text = " " Then
+            If txtValue.Text = " " OrElse txtValue.Text = "" OrElse txtValue.Text = "-" Then
 
 
             Else
