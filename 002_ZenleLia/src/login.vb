@@ -59,6 +59,7 @@ Public Class login
                 response = New System.IO.StreamReader(webresponse.GetResponseStream)
 
                 vNum = response.ReadLine
+                response.Close()
                 webresponse.Close()
             Catch ex As Exception
                 vNum = ""
@@ -108,8 +109,10 @@ ErrHandle:
         If e.KeyValue = 13 Then
             If My.Settings.useserver = "yes" Then
                 sqlconn = New SqlConnection(My.Settings.sqlserverconnectionstring)
+                sqlcmd.Connection = sqlconn
+                sqlcmd.CommandText = "select * from assets"
                 sqlda.SelectCommand = sqlcmd
-                ds.Tables.Add("assets")
+                If Not ds.Tables.Contains("assets") Then ds.Tables.Add("assets")
                 ds.Tables("assets").Clear()
                 sqlcmd.Connection.Open()
                 sqlda.SelectCommand.ExecuteNonQuery()
@@ -145,6 +148,7 @@ ErrHandle:
                         End Try
                     Next
                 Catch ex As Exception
+                    conn.Close()
                     options.Show()
                 End Try
             End If
@@ -204,6 +208,8 @@ ErrHandle:
 
         If My.Settings.useserver = "yes" Then
             sqlconn = New SqlConnection(My.Settings.sqlserverconnectionstring)
+            sqlcmd.Connection = sqlconn
+            sqlcmd.CommandText = "select * from assets"
             sqlda.SelectCommand = sqlcmd
             ds.Tables.Add("assets")
             ds.Tables("assets").Clear()
@@ -226,10 +232,15 @@ ErrHandle:
             Catch ex As Exception
             End Try
             ds.Tables("users").Clear()
-            conn.Open()
-            da.SelectCommand.ExecuteNonQuery()
-            da.Fill(ds.Tables("users"))
-            conn.Close()
+            Try
+                conn.Open()
+                da.SelectCommand.ExecuteNonQuery()
+                da.Fill(ds.Tables("users"))
+            Catch ex As Exception
+                options.Show()
+            Finally
+                conn.Close()
+            End Try
 
             For i = 0 To ds.Tables("users").Rows.Count
                 Try
