@@ -106,7 +106,7 @@ Partial Public Class options
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         fileLocation = OpenFileDialog1.FileName
 
         TextBox2.Text = fileLocation
@@ -122,8 +122,7 @@ Partial Public Class options
         My.Settings.Save()
 
         Try
-            ' This writer rewrites bkpsettings.xml with only the first six elements. kindofbackup
-            ' and the ftp* elements written by Button6 are gone from the file after a save here.
+            ' This writer rewrites bkpsettings.xml with the same elements that Button6 writes.
             Dim xWriter As New Xml.XmlTextWriter(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\bkpsettings.xml", Nothing)
             xWriter.WriteStartDocument(True)
             xWriter.WriteStartElement("settings")
@@ -153,6 +152,26 @@ Partial Public Class options
 
             xWriter.WriteStartElement("backupdatabaselocation")
             xWriter.WriteString(My.Settings.backupdatabaselocation)
+            xWriter.WriteEndElement()
+
+            xWriter.WriteStartElement("kindofbackup")
+            xWriter.WriteString("local all")
+            xWriter.WriteEndElement()
+
+            xWriter.WriteStartElement("ftpusername")
+            xWriter.WriteString(My.Settings.ftpusername)
+            xWriter.WriteEndElement()
+
+            xWriter.WriteStartElement("ftpsite")
+            xWriter.WriteString(My.Settings.ftpsite)
+            xWriter.WriteEndElement()
+
+            xWriter.WriteStartElement("ftpfolder")
+            xWriter.WriteString(My.Settings.ftpfolder)
+            xWriter.WriteEndElement()
+
+            xWriter.WriteStartElement("ftppassword")
+            xWriter.WriteString(Encrypt(Decrypt(My.Settings.ftppassword)))
             xWriter.WriteEndElement()
 
             xWriter.WriteEndElement()
@@ -208,18 +227,21 @@ Partial Public Class options
 
         End Try
 
-        DbConnection.Open()
-        da.SelectCommand.ExecuteNonQuery()
-        da.Fill(dslist.Tables("users"))
-        DbConnection.Close()
+        Try
+            DbConnection.Open()
+            da.SelectCommand.ExecuteNonQuery()
+            da.Fill(dslist.Tables("users"))
+        Finally
+            DbConnection.Close()
+        End Try
         Try
             ' Columns are taken by position, the second and third of the first matching row. When
-            ' no row matches, the exception is swallowed and user and pass keep the values from
-            ' the previous call.
+            ' no row matches, user and pass are cleared.
             Me.user = dslist.Tables(0).Rows(0).Item(1).ToString
             Me.pass = dslist.Tables(0).Rows(0).Item(2).ToString
         Catch ex As Exception
-
+            Me.user = ""
+            Me.pass = ""
         End Try
 
         addeditlogin.Show()
@@ -560,15 +582,22 @@ Partial Public Class options
         request.Method = Net.WebRequestMethods.Ftp.UploadFile
         request.Credentials = credential
         Dim stream As New System.IO.FileStream(source, System.IO.FileMode.Open)
-        ' The upper bound is Length - 1, so a 10-byte file gives New Byte(9), which has 10
-        ' elements. CInt limits this to files under 2 GB.
-        Dim buffer As Byte() = New Byte(CInt(stream.Length - 1)) {}
-        stream.Read(buffer, 0, buffer.Length)
-        stream.Close()
+        Dim buffer As Byte()
+        Try
+            ' The upper bound is Length - 1, so a 10-byte file gives New Byte(9), which has 10
+            ' elements. CInt limits this to files under 2 GB.
+            buffer = New Byte(CInt(stream.Length - 1)) {}
+            stream.Read(buffer, 0, buffer.Length)
+        Finally
+            stream.Close()
+        End Try
         request.ContentLength = buffer.Length
         Dim reqStream As System.IO.Stream = request.GetRequestStream()
-        reqStream.Write(buffer, 0, buffer.Length)
-        reqStream.Close()
+        Try
+            reqStream.Write(buffer, 0, buffer.Length)
+        Finally
+            reqStream.Close()
+        End Try
         ' GetResponse finishes the FTP transfer, and an FTP error status surfaces here as a
         ' WebException.
         Dim response As System.Net.FtpWebResponse = request.GetResponse()
