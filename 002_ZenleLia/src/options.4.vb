@@ -18,7 +18,7 @@ Partial Public Class options
             myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             myProcess.StartInfo.CreateNoWindow = True
             myProcess.Start()
-            myProcess.WaitForExit(1000)
+            myProcess.WaitForExit()
             If myProcess.HasExited = False Then
                 myProcess.Kill()
             End If
@@ -65,7 +65,8 @@ Partial Public Class options
             Try
                 My.Computer.FileSystem.MoveFile(My.Settings.imagesFolder & "\assetsdb.mdb", My.Settings.localdatabaselocation, True)
             Catch ex As Exception
-
+                MsgBox(ex.Message)
+                Exit Sub
             End Try
             Application.Exit()
             System.Diagnostics.Process.Start(Application.ExecutablePath, "")
@@ -164,7 +165,7 @@ Partial Public Class options
                         End Try
                         Try
                             Application.Exit()
-                            My.Computer.FileSystem.CopyFile(My.Settings.imagesFolder & "\assetsdb.mdb", My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\assetsdb.mdb", True)
+                            My.Computer.FileSystem.CopyFile(My.Settings.imagesFolder & "\assetsdb.mdb", My.Settings.localdatabaselocation, True)
                             System.Diagnostics.Process.Start(Application.ExecutablePath, "")
                         Catch ex As Exception
 
@@ -312,6 +313,7 @@ Partial Public Class options
 
             Dim response As FtpWebResponse = request.GetResponse()
             MessageBox.Show("Result : " + response.StatusDescription)
+            response.Close()
 
 
         Catch ex As Exception
@@ -325,13 +327,15 @@ Partial Public Class options
         ' Create FTPS client object.
         Dim oFTPSClient As New AlexPilotti.FTPS.Client.FTPSClient()
 
+        Try
+            ' Connect to the remote server over TLS.
+            oFTPSClient.Connect("ftp.backupserver.example", New NetworkCredential("ftpuser", "FTP_PASSWORD_PLACEHOLDER"), AlexPilotti.FTPS.Client.ESSLSupportMode.ExplicitAndDataChannelRequirement, AddressOf ValidateTestServerCertificate)
 
-        ' Connect to the remote server over TLS.
-        oFTPSClient.Connect("ftp.backupserver.example", New NetworkCredential("ftpuser", "FTP_PASSWORD_PLACEHOLDER"), AlexPilotti.FTPS.Client.ESSLSupportMode.ExplicitAndDataChannelRequirement, AddressOf ValidateTestServerCertificate)
-
-        oFTPSClient.PutFile("C:\Users\user\Documents\backupall.zip", "backupall.zip", AddressOf TransferCallback)
-
-        Me.Cursor = Cursors.Arrow
+            oFTPSClient.PutFile("C:\Users\user\Documents\backupall.zip", "backupall.zip", AddressOf TransferCallback)
+        Finally
+            oFTPSClient.Dispose()
+            Me.Cursor = Cursors.Arrow
+        End Try
     End Sub
 
     Private Function ValidateTestServerCertificate( _

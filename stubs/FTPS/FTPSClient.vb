@@ -54,6 +54,10 @@ Namespace Global.AlexPilotti.FTPS.Client
             Return sent
         End Function
 
+        ' Each request above closes its own connection, so nothing is held to release.
+        Public Sub Dispose()
+        End Sub
+
         Private Function Request(ByVal path As String, ByVal method As String) As FtpWebRequest
             Dim r As FtpWebRequest = CType(WebRequest.Create("ftp://" & hostname & "/" & path), FtpWebRequest)
             r.Method = method
