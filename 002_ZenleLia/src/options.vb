@@ -88,10 +88,13 @@ Partial Public Class options
             End Try
 
             ds.Tables("users").Clear()
-            conn.Open()
-            da.SelectCommand.ExecuteNonQuery()
-            da.Fill(ds.Tables("users"))
-            conn.Close()
+            Try
+                conn.Open()
+                da.SelectCommand.ExecuteNonQuery()
+                da.Fill(ds.Tables("users"))
+            Finally
+                conn.Close()
+            End Try
 
             Dim counter As Integer
             Dim UpperBound As Integer
@@ -100,7 +103,7 @@ Partial Public Class options
                 ListBox1.Items.Add(ds.Tables(0).Rows(counter).Item(1).ToString)
             Next counter
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -278,6 +281,7 @@ Partial Public Class options
         Try
             Dim currentClient As New Net.WebClient()
             AddHandler currentClient.UploadProgressChanged, AddressOf UpdateProgressBar
+            AddHandler currentClient.UploadFileCompleted, AddressOf UploadCompleted
 
             Dim i As Integer
             For i = 0 To 900000000
@@ -298,6 +302,11 @@ Partial Public Class options
             MsgBox(ex.Message)
         End Try
 
+    End Sub
+    Private Sub UploadCompleted(sender As Object, e As Net.UploadFileCompletedEventArgs)
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        End If
     End Sub
     Public Sub DownloadFile(uri As String, destFile As String, Optional username As String = Nothing, Optional pwd As String = Nothing)
         Dim client As New Net.WebClient
