@@ -20,21 +20,18 @@ Public Class ImageRetriever
         Dim disposeList As New List(Of Object)
 
         Dim manager As WIALib.WiaClass = Nothing
-        disposeList.Add(manager)
         Dim devices As WIALib.CollectionClass = Nothing
-        disposeList.Add(devices)
         Dim device As WIALib.ItemClass = Nothing
-        disposeList.Add(device)
         Dim results As WIALib.CollectionClass = Nothing
-        disposeList.Add(results)
         Dim tempImage As WIALib.ItemClass = Nothing
-        disposeList.Add(tempImage)
 
         ' provide a new instance of the WIA Manager
         manager = New WIALib.WiaClass()
+        disposeList.Add(manager)
 
         ' retrieve a list of WIA objects available. 
         devices = TryCast(manager.Devices, WIALib.CollectionClass)
+        disposeList.Add(devices)
 
         ' Checked before the selection dialog, so with no devices attached the user never sees
         ' it.
@@ -45,7 +42,9 @@ Public Class ImageRetriever
 
         ' Show the selection dialog and create an object of the selected device (scanner)
         device = DirectCast(manager.Create(), WIALib.ItemClass)
+        disposeList.Add(device)
         If device Is Nothing Then
+            DisposeComObjects(disposeList)
             Throw New AcquisitionException("No device selected.")
         End If
 
@@ -61,6 +60,7 @@ Public Class ImageRetriever
         ' Color intent is requested; a result that is not a collection is treated as no
         ' pictures.
         results = TryCast(device.GetItemsFromUI(wiaFlagScanOptions, WIALib.WiaIntent.ImageTypeColor), WIALib.CollectionClass)
+        disposeList.Add(results)
         If results Is Nothing Then
             DisposeComObjects(disposeList)
             Throw New AcquisitionException("No pictures selected.")
@@ -75,15 +75,20 @@ Public Class ImageRetriever
             ' result gets its own file.
             Dim fileName As String = System.IO.Path.GetTempFileName()
             tempImage = DirectCast(Marshal.CreateWrapperOfType(result, GetType(WIALib.ItemClass)), WIALib.ItemClass)
+            disposeList.Add(tempImage)
             tempImage.Transfer(fileName, False)
-            ' Image.FromFile keeps the file open until the bitmap is disposed; the caller owns
-            ' each returned bitmap.
-            images.Add(DirectCast(Image.FromFile(fileName), Bitmap))
+            ' Image.FromFile keeps the file open until the image is disposed, so the pixels are
+            ' copied into a new bitmap before the file is removed; the caller owns each returned bitmap.
+            Using loaded As Image = Image.FromFile(fileName)
+                images.Add(New Bitmap(loaded))
+            End Using
+            System.IO.File.Delete(fileName)
             ' Releases the wrapper for the raw result once its data has been copied to disk.
             Marshal.ReleaseComObject(result)
         Next result
 
         ' An empty result collection yields an empty list rather than an exception.
+        DisposeComObjects(disposeList)
         Return images
     End Function
 
@@ -94,8 +99,8 @@ Public Class ImageRetriever
     ''' <remarks></remarks>
     Private Sub DisposeComObjects(ByVal objects As List(Of Object))
         For Each obj As Object In objects
-            ' ReleaseComObject rejects Nothing, so unset entries are skipped.
-            If obj IsNot Nothing Then
+            ' ReleaseComObject rejects Nothing and objects that are not COM objects, so those are skipped.
+            If obj IsNot Nothing AndAlso Marshal.IsComObject(obj) Then
                 Marshal.ReleaseComObject(obj)
             End If
         Next obj
