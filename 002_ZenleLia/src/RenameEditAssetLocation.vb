@@ -348,10 +348,13 @@ Public Class RenameEditAssetLocation
             For Each btfil As String In strFiles
 
                 ' The count of existing files becomes a name prefix, e.g. 3 files and "lamp.png"
-                ' gives "3lamp.png". If that name already exists, the copy fails silently.
+                ' gives "3lamp.png". If that name already exists, the count goes up until it is free.
                 filescount = filescount + 1
 
             Next
+            While My.Computer.FileSystem.FileExists(My.Settings.imagesFolder & "\Icons\" & filescount & OpenFileDialog1.SafeFileName)
+                filescount = filescount + 1
+            End While
             Try
                 My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, My.Settings.imagesFolder & "\Icons\" & filescount & OpenFileDialog1.SafeFileName)
             Catch ex As Exception

@@ -274,6 +274,9 @@ Partial Class RenameLocation
             For Each f As String In dirInfo
                 x2 = x2 + 1
             Next
+            While My.Computer.FileSystem.FileExists(My.Settings.imagesFolder & "\Icons\" & x2 & OpenFileDialog1.SafeFileName)
+                x2 = x2 + 1
+            End While
 
             Try
                 My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, My.Settings.imagesFolder & "\Icons\" & x2 & OpenFileDialog1.SafeFileName)

@@ -337,11 +337,14 @@ Public Class RenameNewAssetLocation
             For Each fileName In Files
                 i = i + 1
             Next
+            While My.Computer.FileSystem.FileExists(My.Settings.imagesFolder + "\Icons\" + CStr(i) + OpenFileDialog1.SafeFileName)
+                i = i + 1
+            End While
 
             Try
                 ' The file-count prefix keeps two picks of the same file apart. With 3 files
                 ' present, "cup.png" is copied as "3cup.png". If that name already exists, the
-                ' copy fails silently.
+                ' count goes up until it is free.
                 My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, My.Settings.imagesFolder + "\Icons\" + CStr(i) + OpenFileDialog1.SafeFileName)
 
             Catch ex As Exception
