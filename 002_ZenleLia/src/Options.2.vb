@@ -56,9 +56,8 @@ Partial Public Class options
                         unzipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                         unzipIt.StartInfo.CreateNoWindow = True
                         unzipIt.Start()
-                        ' 7za gets at most one second. A process still running after that is
-                        ' killed, and whatever it wrote so far stays on disk.
-                        unzipIt.WaitForExit(1000)
+                        ' 7za is waited for until it has extracted the whole archive.
+                        unzipIt.WaitForExit()
 
 
                         If unzipIt.HasExited = False Then
@@ -80,7 +79,7 @@ Partial Public Class options
                         unzipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                         unzipIt.StartInfo.CreateNoWindow = True
                         unzipIt.Start()
-                        unzipIt.WaitForExit(1000)
+                        unzipIt.WaitForExit()
 
 
                         If unzipIt.HasExited = False Then
@@ -121,7 +120,7 @@ Partial Public Class options
                     unzipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                     unzipIt.StartInfo.CreateNoWindow = True
                     unzipIt.Start()
-                    unzipIt.WaitForExit(1000)
+                    unzipIt.WaitForExit()
 
 
                     If unzipIt.HasExited = False Then
@@ -155,7 +154,7 @@ Partial Public Class options
                     unzipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                     unzipIt.StartInfo.CreateNoWindow = True
                     unzipIt.Start()
-                    unzipIt.WaitForExit(1000)
+                    unzipIt.WaitForExit()
 
                     If unzipIt.HasExited = False Then
                         unzipIt.Kill()
@@ -385,7 +384,7 @@ Partial Public Class options
         zipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         zipIt.StartInfo.CreateNoWindow = True
         zipIt.Start()
-        zipIt.WaitForExit(1000)
+        zipIt.WaitForExit()
 
 
         If zipIt.HasExited = False Then
@@ -402,7 +401,7 @@ Partial Public Class options
         zipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         zipIt.StartInfo.CreateNoWindow = True
         zipIt.Start()
-        zipIt.WaitForExit(1000)
+        zipIt.WaitForExit()
 
 
         If zipIt.HasExited = False Then
@@ -418,15 +417,14 @@ Partial Public Class options
         zipIt = New Process
         zipIt.StartInfo.FileName = Application.StartupPath + "\7za.exe"
         ' The wildcard takes everything in the images folder, including notes.zip, folders.zip and
-        ' assetsdb.mdb made just above. Each run of 7za is limited to one second, as for the other
-        ' archives.
+        ' assetsdb.mdb made just above.
         zipIt.StartInfo.Arguments = "a -tzip " & Chr(34) & My.Settings.imagesFolder & "\backupall.zip" & Chr(34) & " " & Chr(34) & My.Settings.imagesFolder & "\*" & Chr(34) & " -pAhI314159265"
 
 
         zipIt.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         zipIt.StartInfo.CreateNoWindow = True
         zipIt.Start()
-        zipIt.WaitForExit(1000)
+        zipIt.WaitForExit()
 
 
         If zipIt.HasExited = False Then

@@ -467,9 +467,7 @@ Partial Public Class options
         myProcess.StartInfo.CreateNoWindow = True
 
         myProcess.Start()
-        ' This waits at most 1000 ms. A 7-Zip run still going after that is killed, so a large
-        ' folder can leave a partial or missing archive with no error shown.
-        myProcess.WaitForExit(1000)
+        myProcess.WaitForExit()
 
         If myProcess.HasExited = False Then
             myProcess.Kill()
@@ -511,7 +509,7 @@ Partial Public Class options
         myProcess.StartInfo.CreateNoWindow = True
 
         myProcess.Start()
-        myProcess.WaitForExit(1000)
+        myProcess.WaitForExit()
 
         If myProcess.HasExited = False Then
             myProcess.Kill()

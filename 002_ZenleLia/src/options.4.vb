@@ -33,7 +33,7 @@ Partial Public Class options
         myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         myProcess.StartInfo.CreateNoWindow = True
         myProcess.Start()
-        myProcess.WaitForExit(1000)
+        myProcess.WaitForExit()
         If myProcess.HasExited = False Then
             myProcess.Kill()
         End If
@@ -45,7 +45,7 @@ Partial Public Class options
         myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         myProcess.StartInfo.CreateNoWindow = True
         myProcess.Start()
-        myProcess.WaitForExit(1000)
+        myProcess.WaitForExit()
         If myProcess.HasExited = False Then
             myProcess.Kill()
         End If
@@ -139,7 +139,7 @@ Partial Public Class options
                             myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                             myProcess.StartInfo.CreateNoWindow = True
                             myProcess.Start()
-                            myProcess.WaitForExit(1000)
+                            myProcess.WaitForExit()
                             If myProcess.HasExited = False Then
                                 myProcess.Kill()
                             End If
@@ -155,7 +155,7 @@ Partial Public Class options
                             myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                             myProcess.StartInfo.CreateNoWindow = True
                             myProcess.Start()
-                            myProcess.WaitForExit(1000)
+                            myProcess.WaitForExit()
                             If myProcess.HasExited = False Then
                                 myProcess.Kill()
                             End If

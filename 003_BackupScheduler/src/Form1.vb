@@ -203,7 +203,7 @@ Public Class Form1
             procZipfolders.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             procZipfolders.StartInfo.CreateNoWindow = True
             procZipfolders.Start()
-            procZipfolders.WaitForExit(1000)
+            procZipfolders.WaitForExit()
             If Not (procZipfolders.HasExited) Then
                 procZipfolders.Kill()
             End If
@@ -218,7 +218,7 @@ Public Class Form1
             procZipfolders.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             procZipfolders.StartInfo.CreateNoWindow = True
             procZipfolders.Start()
-            procZipfolders.WaitForExit(1000)
+            procZipfolders.WaitForExit()
             If Not (procZipfolders.HasExited) Then
                 procZipfolders.Kill()
             End If
@@ -234,7 +234,7 @@ Public Class Form1
                 procZipfolders.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 procZipfolders.StartInfo.CreateNoWindow = True
                 procZipfolders.Start()
-                procZipfolders.WaitForExit(1000)
+                procZipfolders.WaitForExit()
                 If Not (procZipfolders.HasExited) Then
                     procZipfolders.Kill()
                 End If
@@ -254,7 +254,7 @@ Public Class Form1
                 procZipfolders.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 procZipfolders.StartInfo.CreateNoWindow = True
                 procZipfolders.Start()
-                procZipfolders.WaitForExit(1000)
+                procZipfolders.WaitForExit()
                 If Not (procZipfolders.HasExited) Then
                     procZipfolders.Kill()
                 End If
@@ -271,7 +271,7 @@ Public Class Form1
                 procZipfolders.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 procZipfolders.StartInfo.CreateNoWindow = True
                 procZipfolders.Start()
-                procZipfolders.WaitForExit(1000)
+                procZipfolders.WaitForExit()
                 If Not (procZipfolders.HasExited) Then
                     procZipfolders.Kill()
                 End If
@@ -336,7 +336,7 @@ Public Class Form1
             procZipfolders.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             procZipfolders.StartInfo.CreateNoWindow = True
             procZipfolders.Start()
-            procZipfolders.WaitForExit(500)
+            procZipfolders.WaitForExit()
             If Not (procZipfolders.HasExited) Then
                 procZipfolders.Kill()
             End If
@@ -359,7 +359,7 @@ Public Class Form1
                 procZipfolders.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 procZipfolders.StartInfo.CreateNoWindow = True
                 procZipfolders.Start()
-                procZipfolders.WaitForExit(1000)
+                procZipfolders.WaitForExit()
                 If Not (procZipfolders.HasExited) Then
                     procZipfolders.Kill()
                 End If
@@ -381,7 +381,7 @@ Public Class Form1
                 procZipfolders.StartInfo.CreateNoWindow = True
 
                 procZipfolders.Start()
-                procZipfolders.WaitForExit(1000)
+                procZipfolders.WaitForExit()
                 If Not (procZipfolders.HasExited) Then
                     procZipfolders.Kill()
                 End If
@@ -405,7 +405,7 @@ Public Class Form1
                 procZipfolders.StartInfo.CreateNoWindow = True
 
                 procZipfolders.Start()
-                procZipfolders.WaitForExit(1000)
+                procZipfolders.WaitForExit()
                 If Not (procZipfolders.HasExited) Then
                     procZipfolders.Kill()
                 End If
