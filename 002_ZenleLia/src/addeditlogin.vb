@@ -21,7 +21,11 @@ Public Class addeditlogin
             da.SelectCommand = cmd
             da.Fill(users)
             cmd.CommandText = "insert into users values (?, ?, ?, '', '')"
-            cmd.Parameters.AddWithValue("@id", CStr(users.Rows.Count + 1))
+            Dim checkcount As Integer = users.Rows.Count
+            For Each r As DataRow In users.Rows
+                If CInt(r(0)) > checkcount Then checkcount = CInt(r(0))
+            Next
+            cmd.Parameters.AddWithValue("@id", CStr(checkcount + 1))
             cmd.Parameters.AddWithValue("@userid", userid.Text)
             cmd.Parameters.AddWithValue("@password", password.Text)
         Else
