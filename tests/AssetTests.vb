@@ -164,6 +164,15 @@ Public Class AssetTests
         Assert.Equal("Send to Trash?", Forms.deleteAsset.Label1.Text)
         Forms.deleteAsset.Button1.PerformClick()
         Assert.Equal("Trash", Query("select location from assets where ID = " & id).Single()(0))
+        ' Found by a search, the trashed asset is only sent to Trash again, as the question says.
+        main.ByIDToolStripMenuItem.PerformClick()
+        main.ToolStripButton4.Text = CStr(id)
+        main.ToolStripSplitButton1.PerformButtonClick()
+        main.DataGridView1.ClearSelection()
+        main.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = CStr(id)).Selected = True
+        main.ToolStripButton2.PerformClick()
+        Forms.deleteAsset.Button1.PerformClick()
+        Assert.Equal("Trash", Query("select location from assets where ID = " & id).Single()(0))
         SelectAsset("Trash", id)
         main.DeleteAssetToolStripMenuItem.PerformClick()
         Assert.True(Forms.deleteAsset.CheckBox1.Visible)

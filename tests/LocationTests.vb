@@ -155,7 +155,11 @@ Public Class LocationTests
         Assert.True(Directory.Exists(Folder("Trash\" & name2)))
         Assert.Equal(2, main.TreeView1.Nodes(1).ImageIndex)
 
-        UseMenu("Trash\" & name1, main.DeleteContainerToolStripMenuItem)
+        ' With no row of the grid chosen, the location's assets go all the same.
+        ClickNode(Node("Trash\" & name1))
+        ClickNode(Node("Trash\" & name1), MouseButtons.Right)
+        main.DataGridView1.ClearSelection()
+        Dialogs.Answering(AddressOf main.DeleteContainerToolStripMenuItem.PerformClick, DialogResult.Yes)
         ClickNode(Node("Trash\" & name2))
         Dialogs.Answering(AddressOf main.ToolStripButton6.PerformClick, DialogResult.Yes)
         Assert.False(Directory.Exists(Folder("Trash\" & name1)))
@@ -229,6 +233,8 @@ Public Class LocationTests
         Pump(Function() categories.Visible)
         categories.TextBox1.Text = category
         categories.Button2.PerformClick()
+        categories.TextBox1.Text = "Power " & category
+        categories.Button2.PerformClick()
         Assert.Contains(category, categories.ListBox1.Items.Cast(Of String))
         Assert.Single(Query("select * from categories where categoryName = '" & category & "'"))
 
@@ -255,6 +261,7 @@ Public Class LocationTests
         categories.ListBox1.SelectedItem = category
         categories.Button1.PerformClick()
         Assert.DoesNotContain(category, categories.ListBox1.Items.Cast(Of String))
+        Assert.Contains("Power " & category, categories.ListBox1.Items.Cast(Of String)) ' only the chosen one goes
         Assert.Empty(Query("select * from categories where categoryName = '" & category & "'"))
         categories.Close()
     End Sub
