@@ -236,8 +236,7 @@ Partial Public Class Form1
         ' Catch ends the click.
         If TreeView1.SelectedNode.Text <> "Locations" Then
             result = MsgBox("Are You Sure", MsgBoxStyle.YesNo, "DELETE")
-            ' MsgBox returns 6 for Yes.
-            If result = 6 Then
+            If result = MsgBoxResult.Yes Then
 
                 ' The menu item's text picks the mode, so the text must match exactly.
                 If DeleteContainerToolStripMenuItem.Text = "Empty Trash" Then

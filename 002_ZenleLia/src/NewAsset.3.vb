@@ -104,8 +104,7 @@ Partial Public Class NewAsset
         If TreeView1.SelectedNode.Text <> "Locations" Then
             Dim dresult As New Integer
             Dim result As Integer = MsgBox("Are You Sure", MsgBoxStyle.YesNo, "DELETE")
-            ' 6 is the Yes result of MsgBox.
-            If result = 6 Then
+            If result = MsgBoxResult.Yes Then
                 Dim previousParent = ""
                 Try
                     ' A top-level node has no Parent, so this throws and previousParent stays
@@ -503,8 +502,7 @@ Partial Public Class NewAsset
 
     Private Sub Button7_Click_1(sender As Object, e As EventArgs) Handles Button7.Click
         Dim result As Integer = MsgBox("Are you sure you want to Cancel?", MsgBoxStyle.YesNo, "Cancel")
-        ' 6 is the Yes result of MsgBox.
-        If result = 6 Then
+        If result = MsgBoxResult.Yes Then
             Me.Close()
         End If
     End Sub

@@ -117,7 +117,7 @@ Partial Public Class NewAsset
         Dim canclebox As Integer
         canclebox = MsgBox("Are you sure you want to Cancel?", MsgBoxStyle.YesNo, "Cancel")
 
-        If canclebox = 6 Then
+        If canclebox = MsgBoxResult.Yes Then
             Me.Close()
         End If
     End Sub
@@ -368,7 +368,7 @@ Partial Public Class NewAsset
         Dim canclebox As Integer
         canclebox = MsgBox("Are you sure you want to Cancel?", MsgBoxStyle.YesNo, "Cancel")
 
-        If canclebox = 6 Then
+        If canclebox = MsgBoxResult.Yes Then
             Me.Close()
         End If
     End Sub

@@ -164,8 +164,8 @@ Partial Public Class options
                 Catch ex As Exception
 
                 End Try
-                Dim i2 As Integer = 6
-                If i2 = 6 Then
+                Dim i2 As Integer = MsgBoxResult.Yes
+                If i2 = MsgBoxResult.Yes Then
 
 
 

@@ -53,9 +53,9 @@ Partial Public Class options
 
         Dim buttonPressed As Integer
 
-        buttonPressed = 6
+        buttonPressed = MsgBoxResult.Yes
 
-        If buttonPressed = 6 Then
+        If buttonPressed = MsgBoxResult.Yes Then
             Try
                 My.Computer.FileSystem.DeleteFile(My.Settings.backupdatabaselocation & "\assetsdb.mdb")
 
@@ -131,7 +131,7 @@ Partial Public Class options
             If login.authKey(My.Settings.serial, "assetmanagement314159265") = True Then
                 If RadioButton4.Checked Then
                     Dim buttonPressed As Integer = MsgBox("Are you sure you want to restore the database from local backup?", MsgBoxStyle.YesNo, "Overwrite")
-                    If buttonPressed = 6 Then
+                    If buttonPressed = MsgBoxResult.Yes Then
                         Try
                             Dim myProcess As New Process()
                             myProcess.StartInfo.FileName = Application.StartupPath & "\7za.exe"
@@ -186,7 +186,7 @@ Partial Public Class options
                     End If
                 Else
                     Dim buttonPressed As Integer = MsgBox("Are you sure you want to restore the database from the online backup site?", MsgBoxStyle.YesNo, "Overwrite")
-                    If buttonPressed = 6 Then
+                    If buttonPressed = MsgBoxResult.Yes Then
                         Label14.Text = "Downloading... Please Wait"
                         Dim client As New WebClient()
                         AddHandler client.DownloadProgressChanged, AddressOf UpdateProgressBar2
@@ -217,12 +217,12 @@ Partial Public Class options
             If login.authKey(My.Settings.serial, "assetmanagement314159265") = True Then
                 If RadioButton4.Checked Then
                     Dim buttonPressed As Integer = MsgBox("Are you sure you want to restore the everything from local backup?", MsgBoxStyle.YesNo, "Overwrite")
-                    If buttonPressed = 6 Then
+                    If buttonPressed = MsgBoxResult.Yes Then
                         restorefulllocalbackup()
                     End If
                 Else
                     Dim buttonPressed As Integer = MsgBox("Are you sure you want to restore the database from the online backup site?", MsgBoxStyle.YesNo, "Overwrite")
-                    If buttonPressed = 6 Then
+                    If buttonPressed = MsgBoxResult.Yes Then
                         If login.authKey(My.Settings.serial, "assetmanagement314159265") = True Then
                             Label14.Text = "Downloading..."
                             Button13.Enabled = False
