@@ -1,4 +1,4 @@
-' Issue jobs: add, edit (with workbook), clone, delete and move assets, from the program's start.
+' Jobs: add, edit (with workbook), clone, delete and move assets, from the program's start.
 Public Class AssetTests
 
     Private Shared Function Picture(ByVal name As String) As String

@@ -1,4 +1,4 @@
-' Issue jobs: locations (new, custom icons, rename, delete, Trash, move), categories and vendors, from the program's start.
+' Jobs: locations (new, custom icons, rename, delete, Trash, move), categories and vendors, from the program's start.
 Public Class LocationTests
 
     Private Shared Function Unique(ByVal name As String) As String

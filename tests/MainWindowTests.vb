@@ -1,4 +1,4 @@
-' Issue jobs: the main window (browse, preview, photos, search, sort, views, summary, help, exit), from the program's start.
+' Jobs: the main window (browse, preview, photos, search, sort, views, summary, help, exit), from the program's start.
 Public Class MainWindowTests
     Implements IClassFixture(Of MainWindowTests.Data)
 

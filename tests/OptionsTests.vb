@@ -1,7 +1,7 @@
 Imports System.Diagnostics
 Imports System.Xml.Linq
 
-' Issue jobs: the options window (settings, folders, backups and restores local and online, FTP
+' Jobs: the options window (settings, folders, backups and restores local and online, FTP
 ' settings, users, updates), activation, Backup Now and scheduling, from the program's start. No
 ' licence key is made: each gate is clicked and refuses, then the work behind it is called directly.
 ' A restore ends with Application.Exit and a new start of the program: here the first open window

@@ -1,4 +1,4 @@
-' Issue jobs: the five printed reports, from the program's start, each through its print dialog to the
+' Jobs: the five printed reports, from the program's start, each through its print dialog to the
 ' default printer "PDF" (CUPS with cups-pdf, which writes each job as a PDF into ~/PDF; test.sh sets it up).
 Public Class ReportTests
 
