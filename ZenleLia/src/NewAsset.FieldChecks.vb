@@ -62,8 +62,8 @@ Partial Public Class NewAsset
         Else
             ' A single space is the value written back below. Setting Text raises this handler
             ' again, and this test keeps that second pass from showing the message twice. An
-            ' emptied box is not a single space, so clearing it also shows the message.
-            If txtPurchaseprice.Text = " " Then
+            ' emptied box and a lone minus sign, as a negative number starts, pass as well.
+            If txtPurchaseprice.Text = " " OrElse txtPurchaseprice.Text = "" OrElse txtPurchaseprice.Text = "-" Then
 
             Else
                 MsgBox("Please enter only numbers.")
@@ -80,7 +80,7 @@ Partial Public Class NewAsset
         If Double.TryParse(txtCosttoreplace.Text, i) = True Then
 
         Else
-            If txtCosttoreplace.Text = " " Then
+            If txtCosttoreplace.Text = " " OrElse txtCosttoreplace.Text = "" OrElse txtCosttoreplace.Text = "-" Then
 
             Else
                 MsgBox("Please enter only numbers.")
@@ -97,7 +97,7 @@ Partial Public Class NewAsset
         If Double.TryParse(TextBox4.Text, i) = True Then
 
         Else
-            If TextBox4.Text = " " Then
+            If TextBox4.Text = " " OrElse TextBox4.Text = "" OrElse TextBox4.Text = "-" Then
 
             Else
                 MsgBox("Please enter only numbers.")
