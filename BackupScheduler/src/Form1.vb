@@ -204,9 +204,6 @@ Public Class Form1
             procZipfolders.StartInfo.CreateNoWindow = True
             procZipfolders.Start()
             procZipfolders.WaitForExit()
-            If Not (procZipfolders.HasExited) Then
-                procZipfolders.Kill()
-            End If
             procZipfolders.Close()
         Catch ex As Exception
             MsgBox("Zipping Notes Error")
@@ -219,9 +216,6 @@ Public Class Form1
             procZipfolders.StartInfo.CreateNoWindow = True
             procZipfolders.Start()
             procZipfolders.WaitForExit()
-            If Not (procZipfolders.HasExited) Then
-                procZipfolders.Kill()
-            End If
             procZipfolders.Close()
         Catch ex As Exception
             MsgBox("Zipping Folders Error")
@@ -235,9 +229,6 @@ Public Class Form1
                 procZipfolders.StartInfo.CreateNoWindow = True
                 procZipfolders.Start()
                 procZipfolders.WaitForExit()
-                If Not (procZipfolders.HasExited) Then
-                    procZipfolders.Kill()
-                End If
                 procZipfolders.Close()
             Catch ex As Exception
                 MsgBox("Zipping Everything Error")
@@ -255,9 +246,6 @@ Public Class Form1
                 procZipfolders.StartInfo.CreateNoWindow = True
                 procZipfolders.Start()
                 procZipfolders.WaitForExit()
-                If Not (procZipfolders.HasExited) Then
-                    procZipfolders.Kill()
-                End If
                 procZipfolders.Close()
             Catch ex As Exception
                 MsgBox("Zipping Everything Error")
@@ -272,9 +260,6 @@ Public Class Form1
                 procZipfolders.StartInfo.CreateNoWindow = True
                 procZipfolders.Start()
                 procZipfolders.WaitForExit()
-                If Not (procZipfolders.HasExited) Then
-                    procZipfolders.Kill()
-                End If
                 procZipfolders.Close()
             Catch ex As Exception
                 MsgBox("Zipping Everything Error")
@@ -337,9 +322,6 @@ Public Class Form1
             procZipfolders.StartInfo.CreateNoWindow = True
             procZipfolders.Start()
             procZipfolders.WaitForExit()
-            If Not (procZipfolders.HasExited) Then
-                procZipfolders.Kill()
-            End If
             procZipfolders.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -360,9 +342,6 @@ Public Class Form1
                 procZipfolders.StartInfo.CreateNoWindow = True
                 procZipfolders.Start()
                 procZipfolders.WaitForExit()
-                If Not (procZipfolders.HasExited) Then
-                    procZipfolders.Kill()
-                End If
                 procZipfolders.Close()
 
             Catch ex As Exception
@@ -382,9 +361,6 @@ Public Class Form1
 
                 procZipfolders.Start()
                 procZipfolders.WaitForExit()
-                If Not (procZipfolders.HasExited) Then
-                    procZipfolders.Kill()
-                End If
                 procZipfolders.Close()
 
             Catch ex As Exception
@@ -406,9 +382,6 @@ Public Class Form1
 
                 procZipfolders.Start()
                 procZipfolders.WaitForExit()
-                If Not (procZipfolders.HasExited) Then
-                    procZipfolders.Kill()
-                End If
                 procZipfolders.Close()
 
             Catch ex As Exception

@@ -468,10 +468,6 @@ Partial Public Class options
 
         myProcess.Start()
         myProcess.WaitForExit()
-
-        If myProcess.HasExited = False Then
-            myProcess.Kill()
-        End If
         myProcess.Close()
 
 
@@ -510,10 +506,6 @@ Partial Public Class options
 
         myProcess.Start()
         myProcess.WaitForExit()
-
-        If myProcess.HasExited = False Then
-            myProcess.Kill()
-        End If
         myProcess.Close()
         Try
             ' The overwrite flag replaces the previous backup at the backup location. A failed

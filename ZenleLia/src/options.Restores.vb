@@ -19,9 +19,6 @@ Partial Public Class options
             myProcess.StartInfo.CreateNoWindow = True
             myProcess.Start()
             myProcess.WaitForExit()
-            If myProcess.HasExited = False Then
-                myProcess.Kill()
-            End If
             myProcess.Close()
         Catch ex As Exception
 
@@ -34,9 +31,6 @@ Partial Public Class options
         myProcess.StartInfo.CreateNoWindow = True
         myProcess.Start()
         myProcess.WaitForExit()
-        If myProcess.HasExited = False Then
-            myProcess.Kill()
-        End If
         myProcess.Close()
 
         myProcess = New Process()
@@ -46,9 +40,6 @@ Partial Public Class options
         myProcess.StartInfo.CreateNoWindow = True
         myProcess.Start()
         myProcess.WaitForExit()
-        If myProcess.HasExited = False Then
-            myProcess.Kill()
-        End If
         myProcess.Close()
 
         Dim buttonPressed As Integer
@@ -140,9 +131,6 @@ Partial Public Class options
                             myProcess.StartInfo.CreateNoWindow = True
                             myProcess.Start()
                             myProcess.WaitForExit()
-                            If myProcess.HasExited = False Then
-                                myProcess.Kill()
-                            End If
                             myProcess.Close()
                         Catch ex As Exception
 
@@ -156,9 +144,6 @@ Partial Public Class options
                             myProcess.StartInfo.CreateNoWindow = True
                             myProcess.Start()
                             myProcess.WaitForExit()
-                            If myProcess.HasExited = False Then
-                                myProcess.Kill()
-                            End If
                             myProcess.Close()
                         Catch ex As Exception
 

@@ -58,11 +58,6 @@ Partial Public Class options
                         unzipIt.Start()
                         ' 7za is waited for until it has extracted the whole archive.
                         unzipIt.WaitForExit()
-
-
-                        If unzipIt.HasExited = False Then
-                            unzipIt.Kill()
-                        End If
                         unzipIt.Close()
                     Catch ex As Exception
                         MsgBox("Unzip: " & ex.Message)
@@ -80,11 +75,6 @@ Partial Public Class options
                         unzipIt.StartInfo.CreateNoWindow = True
                         unzipIt.Start()
                         unzipIt.WaitForExit()
-
-
-                        If unzipIt.HasExited = False Then
-                            unzipIt.Kill()
-                        End If
                         unzipIt.Close()
                     Catch ex As Exception
                         MsgBox("Database unzip: " & ex.Message)
@@ -122,11 +112,6 @@ Partial Public Class options
                     unzipIt.Start()
                     unzipIt.WaitForExit()
 
-
-                    If unzipIt.HasExited = False Then
-                        unzipIt.Kill()
-                    End If
-
                     unzipIt.Close()
                 Catch ex As Exception
                     MsgBox("Unzip Folder: " & ex.Message)
@@ -155,10 +140,6 @@ Partial Public Class options
                     unzipIt.StartInfo.CreateNoWindow = True
                     unzipIt.Start()
                     unzipIt.WaitForExit()
-
-                    If unzipIt.HasExited = False Then
-                        unzipIt.Kill()
-                    End If
 
                     unzipIt.Close()
                 Catch ex As Exception
@@ -385,11 +366,6 @@ Partial Public Class options
         zipIt.StartInfo.CreateNoWindow = True
         zipIt.Start()
         zipIt.WaitForExit()
-
-
-        If zipIt.HasExited = False Then
-            zipIt.Kill()
-        End If
         zipIt.Close()
         zipIt = New Process
         zipIt.StartInfo.FileName = Application.StartupPath + "\7za.exe"
@@ -402,11 +378,6 @@ Partial Public Class options
         zipIt.StartInfo.CreateNoWindow = True
         zipIt.Start()
         zipIt.WaitForExit()
-
-
-        If zipIt.HasExited = False Then
-            zipIt.Kill()
-        End If
         zipIt.Close()
 
         Try
@@ -425,11 +396,6 @@ Partial Public Class options
         zipIt.StartInfo.CreateNoWindow = True
         zipIt.Start()
         zipIt.WaitForExit()
-
-
-        If zipIt.HasExited = False Then
-            zipIt.Kill()
-        End If
         zipIt.Close()
 
         Try
