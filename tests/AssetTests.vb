@@ -14,8 +14,9 @@ Public Class AssetTests
         Dim main As ZenleLia.Form1 = MainWindow()
         Dim place As String = AddLocation("Den" & Now.Ticks)
         MakeRoom(1)
-        Dim pics() As String = {Picture("a"), Picture("b"), Picture("c")}
-        Dim manual As String = Path.Combine(Path.GetTempPath(), "manual" & Now.Ticks & ".txt")
+        ' An apostrophe in a picture's or attachment's name or a user field is stored as typed.
+        Dim pics() As String = {Picture("a'"), Picture("b"), Picture("c")}
+        Dim manual As String = Path.Combine(Path.GetTempPath(), "manual's" & Now.Ticks & ".txt")
         File.WriteAllText(manual, "manual")
         ClickNode(FindNode(main.TreeView1, place))
         Dialogs.Answering(AddressOf main.NewAssetToolStripMenuItem.PerformClick)
@@ -39,7 +40,7 @@ Public Class AssetTests
         Dialogs.Answering(AddressOf window.Button2.PerformClick, other:=Sub(f) ChooseFiles(f, manual))
         window.TabControl1.SelectedTab = window.TabPage5
         Assert.False(window.DataGridView1.Columns(0).Visible)
-        TypeRow(window.DataGridView1, "drawers", "3")
+        TypeRow(window.DataGridView1, "drawers", "3'")
         Dialogs.Answering(AddressOf window.Button14.PerformClick)
 
         Dim id As Integer = LastID()
@@ -48,7 +49,7 @@ Public Class AssetTests
         Assert.Equal({"Desk", "80", "oak", "Furniture", "100"}, {row(2), row(4), row(26), row(17), row(60)})
         Assert.Equal({Path.GetFileName(pics(0)), Path.GetFileName(pics(2)), "", "top view"}, {row(1), row(13), row(14), row(43)})
         Assert.Equal(manual, Query("select * from attachments where id = " & id).Single()(1))
-        Assert.Equal({"drawers", "3"}, Query("select * from userfields where assetID = " & id).Single().Skip(1).Take(2))
+        Assert.Equal({"drawers", "3'"}, Query("select * from userfields where assetID = " & id).Single().Skip(1).Take(2))
         Assert.NotEmpty(Query("select * from purchasedFrom where purchasedFrom = '" & row(5) & "'"))
         For Each copied In {pics(0), pics(2), manual}
             Assert.True(File.Exists(Path.Combine(ZenleLia.My.Settings.imagesFolder, Path.GetFileName(copied))), copied)

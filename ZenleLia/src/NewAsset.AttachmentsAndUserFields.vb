@@ -243,7 +243,12 @@ Partial Public Class NewAsset
         Catch ex As Exception
             strAttachments(14) = " "
         End Try
-        sqlstr = "INSERT INTO attachments VALUES ('" & curAssetID + 1 & "', '" & strAttachments(0) & "', '" & strAttachments(1) & "', '" & strAttachments(2) & "', '" & strAttachments(3) & "', '" & strAttachments(4) & "', '" & strAttachments(5) & "','" & strAttachments(6) & "','" & strAttachments(7) & "', '" & strAttachments(8) & "', '" & strAttachments(9) & "', '" & strAttachments(10) & "', '" & strAttachments(11) & "', '" & strAttachments(12) & "', '" & strAttachments(13) & "','" & strAttachments(14) & "')"
+        sqlstr = "INSERT INTO attachments VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("?", CStr(curAssetID + 1))
+        For Each attachment As String In strAttachments
+            cmd.Parameters.AddWithValue("?", attachment)
+        Next
         cmd.Connection.Close()
         conn.ConnectionString = sConn
         cmd.Connection.Open()
@@ -387,7 +392,12 @@ Partial Public Class NewAsset
             sPath = initPath
             sConn = My.Settings.assetsdbConnectionString
 
-            sqlstr = "INSERT INTO userfields VALUES ('" & userFieldCurId & "', '" & DataGridView1.Rows(i).Cells(1).Value & "', '" & DataGridView1.Rows(i).Cells(2).Value & "', '" & DataGridView1.Rows(i).Cells(3).Value & "', '" & DataGridView1.Rows(i).Cells(4).Value & "', '" & DataGridView1.Rows(i).Cells(5).Value & "', '" & DataGridView1.Rows(i).Cells(6).Value & "')"
+            sqlstr = "INSERT INTO userfields VALUES (?, ?, ?, ?, ?, ?, ?)"
+            cmd.Parameters.Clear()
+            cmd.Parameters.AddWithValue("?", CStr(userFieldCurId))
+            For c = 1 To 6
+                cmd.Parameters.AddWithValue("?", Convert.ToString(DataGridView1.Rows(i).Cells(c).Value))
+            Next
             cmd.Connection.Close()
             conn.ConnectionString = sConn
             cmd.Connection.Open()
