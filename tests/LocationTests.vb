@@ -83,6 +83,10 @@ Public Class LocationTests
         Dim main As ZenleLia.Form1 = MainWindow()
         Dim place As String = AddLocation(Unique("Attic"), icon:=7)
         AddAsset(Unique("Trunk"), place)
+        ' A location whose name ends with the renamed one's (listed with it, its asset first) keeps
+        ' its asset and icon through each rename.
+        Dim big0 As String = AddLocation("Big" & place.Substring(10), icon:=3).Substring(10)
+        AddAsset(Unique("Crate"), "Locations\" & big0)
 
         ' Main window: new name, icon kept.
         Dim name1 As String = Unique("Loft")
@@ -93,6 +97,8 @@ Public Class LocationTests
         Assert.False(Directory.Exists(Folder(place)))
         Assert.Equal(1, AssetsIn(name1))
         Assert.Equal({"7"}, IconRows(name1))
+        Assert.Equal({1, 1}, {AssetsIn(big0), IconRows(big0).Length})
+        Dim big1 As String = AddLocation("Big" & name1, icon:=3).Substring(10)
 
         ' Add Asset: new name and icon.
         Dim window As ZenleLia.NewAsset = OpenAddAsset()
@@ -107,6 +113,8 @@ Public Class LocationTests
         Assert.Equal(1, AssetsIn(name2))
         Assert.Equal({"9"}, IconRows(name2))
         Assert.Equal(9, Node("Locations\" & name2).ImageIndex)
+        Assert.Equal({"3"}, IconRows(big1))
+        Dim big2 As String = AddLocation("Big" & name2, icon:=3).Substring(10)
 
         ' Edit Asset of the asset there: a new location in its tree, then a rename with the icon kept.
         ClickNode(Node("Locations\" & name2))
@@ -118,6 +126,12 @@ Public Class LocationTests
         Assert.True(Directory.Exists(Folder("Locations\" & name2 & "\" & box)))
         Assert.Equal({"2"}, IconRows(box))
         Assert.Equal(2, FindNode(edit.TreeView1, "Locations\" & name2 & "\" & box).ImageIndex)
+        ' An empty name changes nothing.
+        ClickNode(FindNode(edit.TreeView1, "Locations\" & name2), MouseButtons.Right)
+        edit.RenameLocationToolStripMenuItem.PerformClick()
+        Forms.RenameEditAssetLocation.TextBox1.Text = ""
+        Forms.RenameEditAssetLocation.Button1.PerformClick()
+        Assert.Equal({1, 1}, {AssetsIn(name2), IconRows(name2).Length})
         ClickNode(FindNode(edit.TreeView1, "Locations\" & name2), MouseButtons.Right)
         edit.RenameLocationToolStripMenuItem.PerformClick()
         Dim name3 As String = Unique("Eaves")
@@ -126,6 +140,7 @@ Public Class LocationTests
         Assert.True(Directory.Exists(Folder("Locations\" & name3 & "\" & box)))
         Assert.Equal(1, AssetsIn(name3))
         Assert.Equal({"9"}, IconRows(name3))
+        Assert.Equal({"3"}, IconRows(big2))
         edit.Close()
 
         ' Refusals: the Locations root is not renamed; an empty name leaves the folder.
@@ -136,6 +151,34 @@ Public Class LocationTests
         Forms.RenameLocation.TextBox1.Text = ""
         Forms.RenameLocation.Button1.PerformClick()
         Assert.True(Directory.Exists(Folder("Locations\" & name3 & "\" & box)))
+        Assert.Equal({"2"}, IconRows(box))
+
+        ' Add Asset's rename window: deleting a custom icon shows the next one in its place; with no
+        ' icon chosen the location gets the first.
+        window = OpenAddAsset()
+        ClickNode(FindNode(window.TreeView1, "Locations\" & name3 & "\" & box), MouseButtons.Right)
+        window.RenameLocationToolStripMenuItem.PerformClick()
+        Dim rename As ZenleLia.RenameNewAssetLocation = Forms.RenameNewAssetLocation
+        Dim count As Integer = rename.ListView1.Items.Count
+        For Each star In {Unique("star"), Unique("star")}
+            Dim picture As String = Path.Combine(Path.GetTempPath(), star & ".png")
+            Using b As New Bitmap(16, 16)
+                b.Save(picture)
+            End Using
+            Dialogs.Answering(AddressOf rename.Button3.PerformClick, other:=Sub(f) ChooseFiles(f, picture))
+        Next
+        rename.ListView1.Items(count).Selected = True
+        Dialogs.Answering(AddressOf rename.Button4.PerformClick, DialogResult.Yes)
+        Assert.Equal(count, rename.ListView1.Items(count).ImageIndex)
+        rename.ListView1.Items(count).Selected = True
+        Dialogs.Answering(AddressOf rename.Button4.PerformClick, DialogResult.Yes)
+        Assert.Equal(count, rename.ListView1.Items.Count)
+        rename.ListView1.SelectedItems.Clear()
+        Dim bin As String = Unique("Bin")
+        rename.TextBox1.Text = bin
+        rename.Button1.PerformClick()
+        Dialogs.Answering(AddressOf window.Close)
+        Assert.Equal({"0"}, IconRows(bin))
         Discard("Locations\" & name3)
     End Sub
 

@@ -32,7 +32,10 @@ Public Class RenameEditAssetLocation
         Catch ex As Exception
 
         End Try
-        If My.Settings.useserver = "yes" Then
+        ' With an empty name no rows change, as the folder and the tree node keep their old names.
+        If TextBox1.Text = "" Then
+
+        ElseIf My.Settings.useserver = "yes" Then
             Try
                 sqlconn = New SqlConnection(My.Settings.sqlserverconnectionstring)
                 strNodeName = editAsset.strNode
@@ -64,10 +67,9 @@ Public Class RenameEditAssetLocation
 
             sqlconn = New SqlConnection(My.Settings.sqlserverconnectionstring)
             sqlcmd = New SqlCommand("DELETE FROM iconIndex WHERE location like @location", sqlconn)
-            ' The leading "%" matches any location ending in the old name, e.g. "Garage" matches
-            ' both "Garage" and "Old Garage". The old icon row is deleted under the old name
-            ' before the new row is inserted under the new name.
-            sqlcmd.Parameters.AddWithValue("@location", "%" & editAsset.strNode)
+            ' The old icon row is deleted under the old name before the new row is inserted under
+            ' the new name.
+            sqlcmd.Parameters.AddWithValue("@location", editAsset.strNode)
             sqlda.DeleteCommand = sqlcmd
             Try
                 ds.Tables.Add("iconIndex")
@@ -85,9 +87,9 @@ Public Class RenameEditAssetLocation
             sqlcmd = New SqlCommand("INSERT INTO iconIndex VALUES (@id, @iconIndex, @location)", sqlconn)
             ' Random id, e.g. 0.5 + 0.2 / 0.4 = 1.0, stored as "1".
             sqlcmd.Parameters.AddWithValue("@id", CType(Rnd() + (Rnd() / Rnd()), String))
-            ' The list position is stored as text; Load reads it back with CInt from column 1. An
-            ' icon must be selected, or SelectedItems(0) throws here.
-            sqlcmd.Parameters.AddWithValue("@iconIndex", CType(ListView1.SelectedItems(0).Index, String))
+            ' The list position is stored as text; Load reads it back with CInt from column 1. With
+            ' no icon selected, the location gets icon 0.
+            sqlcmd.Parameters.AddWithValue("@iconIndex", If(ListView1.SelectedItems.Count = 0, "0", CType(ListView1.SelectedItems(0).Index, String)))
             sqlcmd.Parameters.AddWithValue("@location", TextBox1.Text)
             sqlda.InsertCommand = sqlcmd
             Try
@@ -143,7 +145,7 @@ Public Class RenameEditAssetLocation
             cmd.CommandType = CommandType.Text
             cmd.CommandText = strCommand
             cmd.Parameters.Clear()
-            cmd.Parameters.AddWithValue("?", "%" & editAsset.strNode)
+            cmd.Parameters.AddWithValue("?", editAsset.strNode)
             da.DeleteCommand = cmd
             Try
                 ds.Tables.Add("iconIndex")
@@ -161,7 +163,7 @@ Public Class RenameEditAssetLocation
             sConn = My.Settings.assetsdbConnectionString
             Try
                 Dim newId As String = CType(Rnd() + (Rnd() / Rnd()), String)
-                Dim newIconIndex As String = CType(ListView1.SelectedItems(0).Index, String)
+                Dim newIconIndex As String = If(ListView1.SelectedItems.Count = 0, "0", CType(ListView1.SelectedItems(0).Index, String))
                 strCommand = "INSERT INTO iconIndex VALUES (?, ?, ?)"
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("?", newId)
@@ -394,6 +396,7 @@ Public Class RenameEditAssetLocation
                         ListView1.SelectedItems(0).Remove()
                         ImageList1.Images.RemoveAt(index)
                         PictureBox1.Image = Nothing
+                        customlistviewicons()
                     Catch ex As Exception
 
                     End Try

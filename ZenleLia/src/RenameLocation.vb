@@ -93,9 +93,11 @@ Partial Class RenameLocation
 
         End Try
 
-        ' In server mode no database rows change here. The folder rename and window refreshes
-        ' below still run.
-        If My.Settings.useserver = "yes" Then 'server mode
+        ' With an empty name, or in server mode, no database rows change here. The folder rename
+        ' and window refreshes below still run.
+        If TextBox1.Text = "" Then
+
+        ElseIf My.Settings.useserver = "yes" Then 'server mode
 
         Else
 
@@ -106,9 +108,8 @@ Partial Class RenameLocation
             cmd.CommandType = CommandType.Text
             Dim th As String
             Try
-                ' Cell 12 of the current grid row holds the old location. It is matched without
-                ' wildcards.
-                th = Form1.DataGridView1.Rows(Form1.rowindex).Cells(12).Value
+                ' Form1.strNode holds the old location. It is matched without wildcards.
+                th = Form1.strNode
                 Dim parentFolder As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\" & Form1.TreeView1.SelectedNode.Parent.Text
                 cmd.Parameters.Clear()
                 cmd.CommandText = "update assets set location = ?, parentNode = ? where location like ?"
@@ -147,7 +148,7 @@ Partial Class RenameLocation
             cmd.CommandType = CommandType.Text
             cmd.CommandText = cmdText
             cmd.Parameters.Clear()
-            cmd.Parameters.AddWithValue("@location", "%" & Form1.strNode)
+            cmd.Parameters.AddWithValue("@location", Form1.strNode)
             da.DeleteCommand = cmd
             Try
                 ds.Tables.Add("iconIndex")
@@ -355,6 +356,7 @@ Partial Class RenameLocation
                         ListView1.SelectedItems(0).Remove()
                         ImageList1.Images.RemoveAt(whichpic)
                         PictureBox1.Image = Nothing
+                        customlistviewicons()
 
                     Catch ex As Exception
 

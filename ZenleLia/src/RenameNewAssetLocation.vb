@@ -106,7 +106,10 @@ Public Class RenameNewAssetLocation
         End Try
         
 
-        If My.Settings.useserver = "yes" Then
+        ' With an empty name no rows change, as the folder and the tree node keep their old names.
+        If TextBox1.Text = "" Then
+
+        ElseIf My.Settings.useserver = "yes" Then
             Try
 
 
@@ -119,7 +122,7 @@ Public Class RenameNewAssetLocation
                 ' update, but the icon rows below are still rewritten.
                 sqlcmd.Parameters.AddWithValue("@parentNode", NewAsset.TreeView1.SelectedNode.Parent.Text)
                 ' With no leading "%" this LIKE matches only the exact old name, while the
-                ' iconIndex queries match any location ending with the node text.
+                ' iconIndex select matches any location ending with the node text.
                 sqlcmd.Parameters.AddWithValue("@location", If(sstr, ""))
                 sqlda.UpdateCommand = sqlcmd
 
@@ -141,7 +144,7 @@ Public Class RenameNewAssetLocation
             '''''''''''''''
             sqlconn = New SqlClient.SqlConnection(My.Settings.sqlserverconnectionstring)
             sqlcmd = New SqlClient.SqlCommand("DELETE FROM iconIndex WHERE location like @location", sqlconn)
-            sqlcmd.Parameters.AddWithValue("@location", "%" & NewAsset.strNode)
+            sqlcmd.Parameters.AddWithValue("@location", NewAsset.strNode)
             sqlda.DeleteCommand = sqlcmd
 
             Try
@@ -161,8 +164,8 @@ Public Class RenameNewAssetLocation
             sqlcmd = New SqlClient.SqlCommand("INSERT INTO iconIndex VALUES (@id, @iconindex, @location)", sqlconn)
             ' The id is random text. For example, 0.5 + 0.2 / 0.4 gives "1".
             sqlcmd.Parameters.AddWithValue("@id", CStr(Rnd() + (Rnd() / Rnd())))
-            ' An icon must be selected. With none, SelectedItems(0) throws outside any Try.
-            sqlcmd.Parameters.AddWithValue("@iconindex", CStr(ListView1.SelectedItems(0).Index))
+            ' With no icon selected, the location gets icon 0.
+            sqlcmd.Parameters.AddWithValue("@iconindex", If(ListView1.SelectedItems.Count = 0, "0", CStr(ListView1.SelectedItems(0).Index)))
             sqlcmd.Parameters.AddWithValue("@location", TextBox1.Text)
             sqlda.InsertCommand = sqlcmd
 
@@ -222,7 +225,7 @@ Public Class RenameNewAssetLocation
             sConn = My.Settings.assetsdbConnectionString
             dstr = "DELETE FROM iconIndex WHERE location like ?"
             cmd.Parameters.Clear()
-            cmd.Parameters.AddWithValue("?", "%" & NewAsset.strNode)
+            cmd.Parameters.AddWithValue("?", NewAsset.strNode)
             conn.ConnectionString = sConn
 
             cmd.Connection = conn
@@ -249,7 +252,7 @@ Public Class RenameNewAssetLocation
             dstr = "INSERT INTO iconIndex VALUES (?, ?, ?)"
             cmd.Parameters.Clear()
             cmd.Parameters.AddWithValue("?", CStr(Rnd() + (Rnd() / Rnd())))
-            cmd.Parameters.AddWithValue("?", CStr(ListView1.SelectedItems(0).Index))
+            cmd.Parameters.AddWithValue("?", If(ListView1.SelectedItems.Count = 0, "0", CStr(ListView1.SelectedItems(0).Index)))
             cmd.Parameters.AddWithValue("?", TextBox1.Text)
             conn.ConnectionString = sConn
             cmd.Connection = conn
@@ -431,6 +434,7 @@ Public Class RenameNewAssetLocation
                         ListView1.SelectedItems(0).Remove()
                         ImageList1.Images.RemoveAt(imageindex)
                         PictureBox1.Image = Nothing
+                        customlistviewicons()
                     Catch ex As Exception
 
                     End Try
