@@ -219,6 +219,12 @@ Public Class MainWindowTests
         main = Browse()
         Assert.True(main.LocationToolStripMenuItem.Checked AndAlso main.DataGridView1.ColumnHeadersVisible)
         Assert.Equal({Color.Khaki.ToArgb(), Color.Khaki.ToArgb(), Color.Khaki.ToArgb(), 14}, {main.DataGridView1.RowsDefaultCellStyle.BackColor.ToArgb(), main.DataGridView1.AlternatingRowsDefaultCellStyle.BackColor.ToArgb(), main.DataGridView1.RowsDefaultCellStyle.SelectionBackColor.ToArgb(), CInt(main.DataGridView1.RowsDefaultCellStyle.Font.Size)})
+
+        ' With no rows in the grid a new font is kept all the same, and so is the row height.
+        ClickNode(Locations.FindNode(main.TreeView1, AddLocation("Bare" & made.Tag)))
+        main.FontDialog1.Font = New Font(FontFamily.GenericSerif, 12)
+        Dialogs.Answering(AddressOf main.GridFontSizeToolStripMenuItem.PerformClick, other:=Sub(f) f.DialogResult = DialogResult.OK)
+        Assert.Equal({12, kept.rowheight}, {CInt(New ZenleLia.My.MySettings().datagridfont.Size), New ZenleLia.My.MySettings().rowheight})
     End Sub
 
     <Fact>

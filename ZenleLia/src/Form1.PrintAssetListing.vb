@@ -60,6 +60,7 @@ Partial Public Class Form1
                 ' Thumbnail slots start at x 40, 170, 300, 430, 560 and 700, roughly 130 apart.
                 ' That fits six 100-wide images inside the 810-wide frame.
                 e.Graphics.DrawImage(image1, 40, 140)
+                graphic.Dispose() : bmp.Dispose() : b.Dispose() : img.Dispose()
             Catch ex As Exception
 
             End Try
@@ -74,6 +75,7 @@ Partial Public Class Form1
 
                 Dim image12 As Image = bmp1
                 e.Graphics.DrawImage(image12, 170, 140)
+                graphic1.Dispose() : bmp1.Dispose() : b1.Dispose() : img1.Dispose()
             Catch ex As Exception
 
             End Try
@@ -88,6 +90,7 @@ Partial Public Class Form1
 
                 Dim image13 As Image = bmp2
                 e.Graphics.DrawImage(image13, 300, 140)
+                graphic2.Dispose() : bmp2.Dispose() : b2.Dispose() : img2.Dispose()
             Catch ex As Exception
 
             End Try
@@ -102,6 +105,7 @@ Partial Public Class Form1
 
                 Dim image14 As Image = bmp3
                 e.Graphics.DrawImage(image14, 430, 140)
+                graphic3.Dispose() : bmp3.Dispose() : b3.Dispose() : img3.Dispose()
             Catch ex As Exception
 
             End Try
@@ -116,6 +120,7 @@ Partial Public Class Form1
 
                 Dim image15 As Image = bmp4
                 e.Graphics.DrawImage(image15, 560, 140)
+                graphic4.Dispose() : bmp4.Dispose() : b4.Dispose() : img4.Dispose()
             Catch ex As Exception
 
             End Try
@@ -130,6 +135,7 @@ Partial Public Class Form1
 
                 Dim image16 As Image = bmp5
                 e.Graphics.DrawImage(image16, 700, 140)
+                graphic5.Dispose() : bmp5.Dispose() : b5.Dispose() : img5.Dispose()
             Catch ex As Exception
 
             End Try
@@ -170,9 +176,9 @@ Partial Public Class Form1
             End Try
             e.Graphics.DrawString("Description", New Font(fstd, FontStyle.Regular), Brushes.Black, 30, 380)
             Try
-                ' A layout rectangle makes the text wrap within 700 units of width instead of
-                ' running off the page.
-                a = New Drawing.Rectangle(285, 380, 700, 15)
+                ' A layout rectangle makes the text wrap within the frame, in the band's 35 units,
+                ' instead of running off the page.
+                a = New Drawing.Rectangle(285, 380, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(9).ToString, New Font(fLG, FontStyle.Regular), Brushes.Black, a)
             Catch ex As Exception
 
@@ -281,14 +287,14 @@ Partial Public Class Form1
             Try
                 ' The box is 35 high, one band's height, so the warranty text wraps within its
                 ' band.
-                Dim r As Drawing.Rectangle = New Drawing.Rectangle(285, 905, 700, 35)
+                Dim r As Drawing.Rectangle = New Drawing.Rectangle(285, 905, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(58).ToString & "  /  " & printalldataset.Tables("assets").Rows(page).Item(59).ToString, New Font(fLG, FontStyle.Regular), Brushes.Black, r)
             Catch ex As Exception
 
             End Try
             e.Graphics.DrawString("Insurance", New Font(fstd, FontStyle.Regular), Brushes.Black, 30, 940)
             Try
-                Dim r As Drawing.Rectangle = New Drawing.Rectangle(285, 940, 700, 35)
+                Dim r As Drawing.Rectangle = New Drawing.Rectangle(285, 940, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(22).ToString & "  /  Policy #: " & printalldataset.Tables("assets").Rows(page).Item(23).ToString & " / Coverage: " & printalldataset.Tables("assets").Rows(page).Item(60).ToString, New Font(fLG, FontStyle.Regular), Brushes.Black, r)
 
             Catch ex As Exception
@@ -394,8 +400,13 @@ Partial Public Class Form1
             DataGridView1.RowsDefaultCellStyle.Font = FontDialog1.Font
 
             y = DataGridView1.Rows.Count - 1
-            ' This reads Rows(0), so the grid needs at least one row.
-            textboxHeight = DataGridView1.Rows(0).Height
+            ' With an empty grid this read fails, and the saved row height keeps its previous
+            ' value.
+            Try
+                textboxHeight = DataGridView1.Rows(0).Height
+            Catch ex As Exception
+                textboxHeight = My.Settings.rowheight
+            End Try
             My.Settings.datagridfont = FontDialog1.Font
             My.Settings.rowheight = textboxHeight
             My.Settings.Save()

@@ -56,6 +56,7 @@ Partial Public Class Form1
                 ' throws and that slot stays blank.
                 img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(1).ToString)
                 bmp = New Bitmap(img)
+                img.Dispose()
                 ' Every photo is squeezed into 100 x 100 whatever its aspect ratio, so the six
                 ' slots line up. The source is drawn at 101 x 101 so the scaled picture reaches
                 ' the right and bottom edges of the thumbnail.
@@ -65,61 +66,72 @@ Partial Public Class Form1
                 g.DrawImage(bmp, 0, 0, oBmp.Width + 1, oBmp.Height + 1)
                 img = oBmp
                 e.Graphics.DrawImage(img, 40, 140)
+                g.Dispose() : oBmp.Dispose() : bmp.Dispose()
             Catch ex As Exception
             End Try
             Try
                 img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(13).ToString)
                 bmp = New Bitmap(img)
+                img.Dispose()
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics
                 g = Graphics.FromImage(oBmp)
                 g.DrawImage(bmp, 0, 0, oBmp.Width + 1, oBmp.Height + 1)
                 img = oBmp
                 e.Graphics.DrawImage(img, 170, 140)
+                g.Dispose() : oBmp.Dispose() : bmp.Dispose()
             Catch ex As Exception
             End Try
             Try
                 img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(14).ToString)
                 bmp = New Bitmap(img)
+                img.Dispose()
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics
                 g = Graphics.FromImage(oBmp)
                 g.DrawImage(bmp, 0, 0, oBmp.Width + 1, oBmp.Height + 1)
                 img = oBmp
                 e.Graphics.DrawImage(img, 300, 140)
+                g.Dispose() : oBmp.Dispose() : bmp.Dispose()
             Catch ex As Exception
             End Try
             Try
                 img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(15).ToString)
                 bmp = New Bitmap(img)
+                img.Dispose()
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics
                 g = Graphics.FromImage(oBmp)
                 g.DrawImage(bmp, 0, 0, oBmp.Width + 1, oBmp.Height + 1)
                 img = oBmp
                 e.Graphics.DrawImage(img, 430, 140)
+                g.Dispose() : oBmp.Dispose() : bmp.Dispose()
             Catch ex As Exception
             End Try
             Try
                 img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(31).ToString)
                 bmp = New Bitmap(img)
+                img.Dispose()
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics
                 g = Graphics.FromImage(oBmp)
                 g.DrawImage(bmp, 0, 0, oBmp.Width + 1, oBmp.Height + 1)
                 img = oBmp
                 e.Graphics.DrawImage(img, 560, 140)
+                g.Dispose() : oBmp.Dispose() : bmp.Dispose()
             Catch ex As Exception
             End Try
             Try
                 img = Image.FromFile(My.Settings.imagesFolder & "/" & printalldataset.Tables("assets").Rows(page).Item(32).ToString)
                 bmp = New Bitmap(img)
+                img.Dispose()
                 Dim oBmp As New Bitmap(100, 100)
                 Dim g As Graphics
                 g = Graphics.FromImage(oBmp)
                 g.DrawImage(bmp, 0, 0, oBmp.Width + 1, oBmp.Height + 1)
                 img = oBmp
                 e.Graphics.DrawImage(img, 700, 140)
+                g.Dispose() : oBmp.Dispose() : bmp.Dispose()
             Catch ex As Exception
             End Try
 
@@ -159,9 +171,9 @@ Partial Public Class Form1
             End Try
             e.Graphics.DrawString("Description", New Font(reportfont, FontStyle.Regular), Brushes.Black, 30, 380)
             Try
-                ' The 700 x 15 layout rectangle limits the description to the first line that
-                ' fits. Any longer text is clipped instead of running into the Receipt row.
-                Dim rectangle As New Rectangle(285, 380, 700, 15)
+                ' The layout rectangle wraps the description within the frame and the band's 35
+                ' units. Any longer text is clipped instead of running into the Receipt row.
+                Dim rectangle As New Rectangle(285, 380, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(9).ToString, New Font(mediumfont, FontStyle.Regular), Brushes.Black, rectangle)
             Catch ex As Exception
 
@@ -269,14 +281,14 @@ Partial Public Class Form1
             Try
                 ' A 35-pixel-high rectangle lets warranty text wrap to a second line inside its
                 ' row without spilling into the next label.
-                Dim rectangle As New Rectangle(285, 905, 700, 35)
+                Dim rectangle As New Rectangle(285, 905, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(58).ToString & "  /  " & printalldataset.Tables("assets").Rows(page).Item(59).ToString, New Font(mediumfont, FontStyle.Regular), Brushes.Black, rectangle)
             Catch ex As Exception
 
             End Try
             e.Graphics.DrawString("Insurance", New Font(reportfont, FontStyle.Regular), Brushes.Black, 30, 940)
             Try
-                Dim rectangle As New Rectangle(285, 940, 700, 35)
+                Dim rectangle As New Rectangle(285, 940, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(22).ToString & "  /  Policy #: " & printalldataset.Tables("assets").Rows(page).Item(23).ToString & " / Coverage: " & printalldataset.Tables("assets").Rows(page).Item(60).ToString, New Font(mediumfont, FontStyle.Regular), Brushes.Black, rectangle)
             Catch ex As Exception
 

@@ -75,6 +75,7 @@ Partial Public Class Form1
                 newG.DrawImage(sourceBitmap, 0, 0, destinationBitmap.Width + 1, destinationBitmap.Height + 1)
                 Dim newImage As Image = destinationBitmap
                 e.Graphics.DrawImage(newImage, 40, 140)
+                newG.Dispose() : destinationBitmap.Dispose() : sourceBitmap.Dispose() : image101.Dispose()
 
             Catch ex As Exception
 
@@ -90,6 +91,7 @@ Partial Public Class Form1
                 newG2.DrawImage(sourceBitmap2, 0, 0, destinationBitmap2.Width + 1, destinationBitmap2.Height + 1)
                 Dim newImage2 As Image = destinationBitmap2
                 e.Graphics.DrawImage(newImage2, 170, 140)
+                newG2.Dispose() : destinationBitmap2.Dispose() : sourceBitmap2.Dispose() : image102.Dispose()
 
 
             Catch ex As Exception
@@ -107,6 +109,7 @@ Partial Public Class Form1
                 newG3.DrawImage(sourceBitmap3, 0, 0, destinationBitmap3.Width + 1, destinationBitmap3.Height + 1)
                 Dim newImage3 As Image = destinationBitmap3
                 e.Graphics.DrawImage(newImage3, 300, 140)
+                newG3.Dispose() : destinationBitmap3.Dispose() : sourceBitmap3.Dispose() : image103.Dispose()
             Catch ex As Exception
 
             End Try
@@ -121,6 +124,7 @@ Partial Public Class Form1
                 newG4.DrawImage(sourceBitmap4, 0, 0, destinationBitmap4.Width + 1, destinationBitmap4.Height + 1)
                 Dim newImage4 As Image = destinationBitmap4
                 e.Graphics.DrawImage(newImage4, 430, 140)
+                newG4.Dispose() : destinationBitmap4.Dispose() : sourceBitmap4.Dispose() : image104.Dispose()
             Catch ex As Exception
 
             End Try
@@ -135,6 +139,7 @@ Partial Public Class Form1
                 newG5.DrawImage(sourceBitmap5, 0, 0, destinationBitmap5.Width + 1, destinationBitmap5.Height + 1)
                 Dim newImage5 As Image = destinationBitmap5
                 e.Graphics.DrawImage(newImage5, 560, 140)
+                newG5.Dispose() : destinationBitmap5.Dispose() : sourceBitmap5.Dispose() : image105.Dispose()
             Catch ex As Exception
 
             End Try
@@ -149,6 +154,7 @@ Partial Public Class Form1
                 newG6.DrawImage(sourceBitmap6, 0, 0, destinationBitmap6.Width + 1, destinationBitmap6.Height + 1)
                 Dim newImage6 As Image = destinationBitmap6
                 e.Graphics.DrawImage(newImage6, 700, 140)
+                newG6.Dispose() : destinationBitmap6.Dispose() : sourceBitmap6.Dispose() : image106.Dispose()
             Catch ex As Exception
 
             End Try
@@ -197,8 +203,8 @@ Partial Public Class Form1
             e.Graphics.DrawString("Description", New Drawing.Font(descfont, FontStyle.Regular), Brushes.Black, 30, 380)
 
             Try
-                ' Only 15 pixels tall, so the description is clipped to its first line.
-                Dim rectdesc = New Rectangle(285, 380, 700, 15)
+                ' The band's 35 units tall, so the description wraps and is clipped after that.
+                Dim rectdesc = New Rectangle(285, 380, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(9).ToString(), New Font(desc1font, FontStyle.Regular), Brushes.Black, rectdesc)
             Catch ex As Exception
 
@@ -318,7 +324,7 @@ Partial Public Class Form1
 
             Try
                 ' 35 pixels tall lets the warranty text wrap within a single grid row.
-                Dim rectwarr = New Rectangle(285, 905, 700, 35)
+                Dim rectwarr = New Rectangle(285, 905, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(58).ToString + "  /  " + printalldataset.Tables("assets").Rows(page).Item(59).ToString, New Font(desc1font, FontStyle.Regular), Brushes.Black, rectwarr)
             Catch ex As Exception
 
@@ -326,7 +332,7 @@ Partial Public Class Form1
 
             e.Graphics.DrawString("Insurance", New Drawing.Font(descfont, FontStyle.Regular), Brushes.Black, 30, 940)
             Try
-                Dim insrect = New Rectangle(285, 940, 700, 35)
+                Dim insrect = New Rectangle(285, 940, 545, 35)
                 ' Three values share one row, joined with fixed separators. An empty value still
                 ' leaves its separator and caption.
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(22).ToString + "  /  Policy #: " + printalldataset.Tables("assets").Rows(page).Item(23).ToString + " / Coverage: " + printalldataset.Tables("assets").Rows(page).Item(60).ToString, New Font(desc1font, FontStyle.Regular), Brushes.Black, insrect)

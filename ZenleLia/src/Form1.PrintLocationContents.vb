@@ -113,6 +113,7 @@ Partial Public Class Form1
                 ' There are six photo slots at x 40, 170, 300, 430, 560 and 700, all at y 140
                 ' inside the band from 115 to 265.
                 e.Graphics.DrawImage(imageDisp, 40, 140)
+                gr.Dispose() : img2.Dispose() : bmp.Dispose() : Img.Dispose()
             Catch ex As Exception
             End Try
             Try
@@ -123,6 +124,7 @@ Partial Public Class Form1
                 gr2.DrawImage(bmp2, 0, 0, img22.Width + 1, img22.Height + 1)
                 Dim imageDisp2 As Image = img22
                 e.Graphics.DrawImage(imageDisp2, 170, 140)
+                gr2.Dispose() : img22.Dispose() : bmp2.Dispose() : Img2.Dispose()
             Catch ex As Exception
             End Try
             Try
@@ -133,6 +135,7 @@ Partial Public Class Form1
                 gr3.DrawImage(bmp3, 0, 0, img23.Width + 1, img23.Height + 1)
                 Dim imageDisp3 As Image = img23
                 e.Graphics.DrawImage(imageDisp3, 300, 140)
+                gr3.Dispose() : img23.Dispose() : bmp3.Dispose() : Img3.Dispose()
             Catch ex As Exception
             End Try
             Try
@@ -143,6 +146,7 @@ Partial Public Class Form1
                 gr4.DrawImage(bmp4, 0, 0, img24.Width + 1, img24.Height + 1)
                 Dim imageDisp4 As Image = img24
                 e.Graphics.DrawImage(imageDisp4, 430, 140)
+                gr4.Dispose() : img24.Dispose() : bmp4.Dispose() : Img4.Dispose()
             Catch ex As Exception
             End Try
             Try
@@ -153,6 +157,7 @@ Partial Public Class Form1
                 gr5.DrawImage(bmp5, 0, 0, img25.Width + 1, img25.Height + 1)
                 Dim imageDisp5 As Image = img25
                 e.Graphics.DrawImage(imageDisp5, 560, 140)
+                gr5.Dispose() : img25.Dispose() : bmp5.Dispose() : Img5.Dispose()
             Catch ex As Exception
             End Try
             Try
@@ -163,6 +168,7 @@ Partial Public Class Form1
                 gr6.DrawImage(bmp6, 0, 0, img26.Width + 1, img26.Height + 1)
                 Dim imageDisp6 As Image = img26
                 e.Graphics.DrawImage(imageDisp6, 700, 140)
+                gr6.Dispose() : img26.Dispose() : bmp6.Dispose() : Img6.Dispose()
             Catch ex As Exception
             End Try
             ' Draws twenty 35-unit rows starting at y 300. The last line is at 300 + 19*35 = 965,
@@ -198,9 +204,9 @@ Partial Public Class Form1
             End Try
             e.Graphics.DrawString("Description", New Font(font1, FontStyle.Regular), Brushes.Black, 30, 380)
             Try
-                ' The description wraps inside a rectangle only 15 units high, so text that does
-                ' not fit is cut off.
-                Dim rect12 As Rectangle = New Rectangle(285, 380, 700, 15)
+                ' The description wraps inside a rectangle of the band's 35 units, so text that
+                ' does not fit is cut off.
+                Dim rect12 As Rectangle = New Rectangle(285, 380, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(9).ToString, New Font(font2, FontStyle.Regular), Brushes.Black, rect12)
             Catch ex As Exception
             End Try
@@ -285,7 +291,7 @@ Partial Public Class Form1
             e.Graphics.DrawString("Warranty", New Font(font1, FontStyle.Regular), Brushes.Black, 30, 905)
             Try
                 ' A 35-unit-high box leaves room for about two wrapped lines.
-                Dim rect2 = New Rectangle(285, 905, 700, 35)
+                Dim rect2 = New Rectangle(285, 905, 545, 35)
                 ' Both columns are read in one Try, so if either is missing the whole Warranty
                 ' line stays blank.
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(58).ToString & "  /  " & printalldataset.Tables("assets").Rows(page).Item(59).ToString, New Font(font2, FontStyle.Regular), Brushes.Black, rect2)
@@ -293,7 +299,7 @@ Partial Public Class Form1
             End Try
             e.Graphics.DrawString("Insurance", New Font(font1, FontStyle.Regular), Brushes.Black, 30, 940)
             Try
-                Dim rect3 = New Rectangle(285, 940, 700, 35)
+                Dim rect3 = New Rectangle(285, 940, 545, 35)
                 e.Graphics.DrawString(printalldataset.Tables("assets").Rows(page).Item(22).ToString & "  /  Policy #: " & printalldataset.Tables("assets").Rows(page).Item(23).ToString & " / Coverage: " & printalldataset.Tables("assets").Rows(page).Item(60).ToString, New Font(font2, FontStyle.Regular), Brushes.Black, rect3)
             Catch ex As Exception
             End Try

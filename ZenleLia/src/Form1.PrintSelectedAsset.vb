@@ -136,6 +136,7 @@ Partial Public Class Form1
             Dim icnImage As Icon
             Dim newImage As System.Drawing.Image = resizedBmpI1
             e.Graphics.DrawImage(newImage, 40, 140)
+            myGraphicsI1.Dispose() : resizedBmpI1.Dispose() : myBitmapI1.Dispose() : myImage.Dispose() : fs.Close()
 
         Catch ex As Exception
         End Try
@@ -150,6 +151,7 @@ Partial Public Class Form1
             Dim icnImage As Icon
             Dim newImage As System.Drawing.Image = resizedBmpI13
             e.Graphics.DrawImage(newImage, 170, 140)
+            myGraphicsI13.Dispose() : resizedBmpI13.Dispose() : myBitmapI13.Dispose() : myImage3.Dispose() : fs3.Close()
 
         Catch ex As Exception
         End Try
@@ -164,6 +166,7 @@ Partial Public Class Form1
             Dim icnImage As Icon
             Dim newImage As System.Drawing.Image = resizedBmpI13
             e.Graphics.DrawImage(newImage, 300, 140)
+            myGraphicsI13.Dispose() : resizedBmpI13.Dispose() : myBitmapI13.Dispose() : myImage3.Dispose() : fs3.Close()
 
         Catch ex As Exception
         End Try
@@ -178,6 +181,7 @@ Partial Public Class Form1
             Dim icnImage As Icon
             Dim newImage As System.Drawing.Image = resizedBmpI13
             e.Graphics.DrawImage(newImage, 430, 140)
+            myGraphicsI13.Dispose() : resizedBmpI13.Dispose() : myBitmapI13.Dispose() : myImage3.Dispose() : fs3.Close()
 
         Catch ex As Exception
         End Try
@@ -191,6 +195,7 @@ Partial Public Class Form1
             Dim icnImage As Icon
             Dim newImage As System.Drawing.Image = resizedBmpI13
             e.Graphics.DrawImage(newImage, 560, 140)
+            myGraphicsI13.Dispose() : resizedBmpI13.Dispose() : myBitmapI13.Dispose() : myImage3.Dispose()
 
         Catch ex As Exception
         End Try
@@ -204,6 +209,7 @@ Partial Public Class Form1
             Dim icnImage As Icon
             Dim newImage As System.Drawing.Image = resizedBmpI13
             e.Graphics.DrawImage(newImage, 700, 140)
+            myGraphicsI13.Dispose() : resizedBmpI13.Dispose() : myBitmapI13.Dispose() : myImage3.Dispose()
 
         Catch ex As Exception
         End Try
@@ -260,9 +266,9 @@ Partial Public Class Form1
         '****************** Description *********************
         e.Graphics.DrawString("Description", New Drawing.Font(_Font1, FontStyle.Regular), Brushes.Black, 30, 380)
         Try
-            ' A layout rectangle wraps the text, and anything beyond its 15-unit height is
+            ' A layout rectangle wraps the text, and anything beyond its 35-unit height is
             ' clipped.
-            Dim rectangleF1 As New Rectangle(285, 380, 700, 15)
+            Dim rectangleF1 As New Rectangle(285, 380, 545, 35)
             ' Description, receipt, warranty and insurance come from the database record, while
             ' the other fields come from grid row rowindex. Both describe the same item only
             ' because the lookup keys on Cells(1) of that row.
@@ -392,7 +398,7 @@ Partial Public Class Form1
         '*************** Warranty ***************************
         e.Graphics.DrawString("Warranty", New Drawing.Font(_Font1, FontStyle.Regular), Brushes.Black, 30, 905)
         Try
-            Dim rectangleF2 As New Rectangle(285, 905, 700, 35)
+            Dim rectangleF2 As New Rectangle(285, 905, 545, 35)
             ' Warranty joins columns 58 and 59. The 35-unit height allows a second wrapped line.
             e.Graphics.DrawString(myRec.Tables("assets").Rows(0)(58).ToString & "  /  " & myRec.Tables("assets").Rows(0)(59).ToString, New Drawing.Font(_TitleFont, FontStyle.Regular), Brushes.Black, rectangleF2)
         Catch ex As Exception
@@ -401,7 +407,7 @@ Partial Public Class Form1
         '*************** Insurance ***************************
         e.Graphics.DrawString("Insurance", New Drawing.Font(_Font1, FontStyle.Regular), Brushes.Black, 30, 940)
         Try
-            Dim rectangleF5 As New Rectangle(285, 940, 700, 35)
+            Dim rectangleF5 As New Rectangle(285, 940, 545, 35)
             ' Insurance joins column 22 with the policy number in column 23 and the coverage in
             ' column 60.
             e.Graphics.DrawString(myRec.Tables("assets").Rows(0).Item(22).ToString & "  /  Policy #: " & myRec.Tables("assets").Rows(0)(23).ToString & " / Coverage: " & myRec.Tables("assets").Rows(0)(60).ToString, New Drawing.Font(_TitleFont, FontStyle.Regular), Brushes.Black, rectangleF5)
