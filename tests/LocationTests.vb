@@ -166,6 +166,7 @@ Public Class LocationTests
                 b.Save(picture)
             End Using
             Dialogs.Answering(AddressOf rename.Button3.PerformClick, other:=Sub(f) ChooseFiles(f, picture))
+            File.Delete(picture)
         Next
         rename.ListView1.Items(count).Selected = True
         Dialogs.Answering(AddressOf rename.Button4.PerformClick, DialogResult.Yes)
