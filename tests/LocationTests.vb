@@ -10,11 +10,11 @@ Public Class LocationTests
     End Function
 
     Private Shared Function IconRows(ByVal name As String) As String()
-        Return Query("select iconIndex from iconIndex where location = '" & name & "'").Select(Function(r) r(0)).ToArray()
+        Return Query("select iconIndex from iconIndex where location = '" & name.Replace("'", "''") & "'").Select(Function(r) r(0)).ToArray()
     End Function
 
     Private Shared Function AssetsIn(ByVal name As String) As Integer
-        Return Query("select ID from assets where location = '" & name & "'").Length
+        Return Query("select ID from assets where location = '" & name.Replace("'", "''") & "'").Length
     End Function
 
     ' A left click (the grid lists the node's assets), then a right click (the tree menu) and item, answering Yes.
@@ -88,8 +88,8 @@ Public Class LocationTests
         Dim big0 As String = AddLocation("Big" & place.Substring(10), icon:=3).Substring(10)
         AddAsset(Unique("Crate"), "Locations\" & big0)
 
-        ' Main window: new name, icon kept.
-        Dim name1 As String = Unique("Loft")
+        ' Main window: new name (an apostrophe and a period in it), icon kept.
+        Dim name1 As String = Unique("Mom's St. Loft")
         UseMenu(place, main.RenameLocationToolStripMenuItem)
         Forms.RenameLocation.TextBox1.Text = name1
         Forms.RenameLocation.Button1.PerformClick()
@@ -98,6 +98,19 @@ Public Class LocationTests
         Assert.Equal(1, AssetsIn(name1))
         Assert.Equal({"7"}, IconRows(name1))
         Assert.Equal({1, 1}, {AssetsIn(big0), IconRows(big0).Length})
+        ' A name that another location's folder has, or a root node (Trash), renames nothing.
+        UseMenu("Locations\" & big0, main.RenameLocationToolStripMenuItem)
+        Forms.RenameLocation.TextBox1.Text = name1
+        Forms.RenameLocation.Button1.PerformClick()
+        Forms.RenameLocation.Close()
+        Assert.Equal({1, 1, 1}, {AssetsIn(big0), AssetsIn(name1), IconRows(name1).Length})
+        Dim bin0 As String = Unique("Bin")
+        UseMenu("Trash", main.RenameLocationToolStripMenuItem)
+        Forms.RenameLocation.TextBox1.Text = bin0
+        Forms.RenameLocation.Button1.PerformClick()
+        Forms.RenameLocation.Close()
+        Assert.False(Directory.Exists(Folder(bin0)))
+        Assert.Empty(IconRows(bin0))
         Dim big1 As String = AddLocation("Big" & name1, icon:=3).Substring(10)
 
         ' Add Asset: new name and icon.

@@ -28,9 +28,11 @@ Public Class RenameEditAssetLocation
         Dim strCommand As String
         strRename = TextBox1.Text
         Try
-
+            ' Nothing is renamed where the folder can't be: a root node (Trash) has no parent
+            ' folder, and the parent may already hold a folder of the new name.
+            If TextBox1.Text <> "" AndAlso My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\" & editAsset.TreeView1.SelectedNode.Parent.FullPath & "\" & TextBox1.Text) AndAlso TextBox1.Text <> editAsset.strNode Then Exit Sub
         Catch ex As Exception
-
+            Exit Sub
         End Try
         ' With an empty name no rows change, as the folder and the tree node keep their old names.
         If TextBox1.Text = "" Then
@@ -62,7 +64,8 @@ Public Class RenameEditAssetLocation
 
                 sqlcmd.Connection.Close()
             Catch ex As Exception
-
+                ' The icon rows and the folder keep the old name, as the assets do.
+                Exit Sub
             End Try
 
             sqlconn = New SqlConnection(My.Settings.sqlserverconnectionstring)

@@ -82,15 +82,16 @@ Partial Class RenameLocation
         Dim cmdText As String
         Dim str As String = TextBox1.Text
         Dim str1 As String = TextBox1.Text
-        ' Only the name written to assets.location has periods and apostrophes removed. For
-        ' example, "Mom's Den." becomes "Moms Den". The unstripped text is still used for the icon
-        ' row, the folder rename and the title.
+        ' str1 is the name without periods and apostrophes, e.g. "Moms Den" for "Mom's Den.". The
+        ' assets take the name as typed, as the icon row, the folder and the title do.
         str1 = str1.Replace(".", "")
         str1 = str1.Replace("'", "")
         Try
-
+            ' Nothing is renamed where the folder can't be: a root node (Trash) has no parent
+            ' folder, and the parent may already hold a folder of the new name.
+            If TextBox1.Text <> "" AndAlso My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\" & Form1.TreeView1.SelectedNode.Parent.FullPath & "\" & TextBox1.Text) AndAlso TextBox1.Text <> Form1.strNode Then Exit Sub
         Catch ex As Exception
-
+            Exit Sub
         End Try
 
         ' With an empty name, or in server mode, no database rows change here. The folder rename
@@ -113,7 +114,7 @@ Partial Class RenameLocation
                 Dim parentFolder As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\" & Form1.TreeView1.SelectedNode.Parent.Text
                 cmd.Parameters.Clear()
                 cmd.CommandText = "update assets set location = ?, parentNode = ? where location like ?"
-                cmd.Parameters.AddWithValue("@location", str1)
+                cmd.Parameters.AddWithValue("@location", str)
                 cmd.Parameters.AddWithValue("@parentNode", parentFolder)
                 cmd.Parameters.AddWithValue("@oldLocation", If(th, ""))
 

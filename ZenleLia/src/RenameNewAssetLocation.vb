@@ -100,9 +100,11 @@ Public Class RenameNewAssetLocation
         Dim sstr As String
 
         Try
-
+            ' Nothing is renamed where the folder can't be: a root node (Trash) has no parent
+            ' folder, and the parent may already hold a folder of the new name.
+            If TextBox1.Text <> "" AndAlso My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\" & NewAsset.TreeView1.SelectedNode.Parent.FullPath & "\" & TextBox1.Text) AndAlso TextBox1.Text <> NewAsset.strNode Then Exit Sub
         Catch ex As Exception
-
+            Exit Sub
         End Try
         
 
@@ -118,8 +120,6 @@ Public Class RenameNewAssetLocation
                 sstr = NewAsset.strnode
                 sqlcmd = New SqlClient.SqlCommand("update assets set location = @newname, parentNode = @parentNode where location like @location", sqlconn)
                 sqlcmd.Parameters.AddWithValue("@newname", newname)
-                ' A root node has no Parent, so this throws; the Catch then skips the asset
-                ' update, but the icon rows below are still rewritten.
                 sqlcmd.Parameters.AddWithValue("@parentNode", NewAsset.TreeView1.SelectedNode.Parent.Text)
                 ' With no leading "%" this LIKE matches only the exact old name, while the
                 ' iconIndex select matches any location ending with the node text.
@@ -138,7 +138,8 @@ Public Class RenameNewAssetLocation
                 sqlda.UpdateCommand.ExecuteNonQuery()
                 sqlcmd.Connection.Close()
             Catch ex As Exception
-
+                ' The icon rows and the folder keep the old name, as the assets do.
+                Exit Sub
             End Try
 
             '''''''''''''''
