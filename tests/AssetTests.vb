@@ -12,9 +12,9 @@ Public Class AssetTests
     <Fact>
     Public Sub AddAssetWithImagesAttachmentsAndUserFields()
         Dim main As ZenleLia.Form1 = MainWindow()
-        Dim place As String = AddLocation("Den" & Now.Ticks)
+        Dim place As String = AddLocation("Den's" & Now.Ticks)
         MakeRoom(1)
-        ' An apostrophe in a picture's or attachment's name or a user field is stored as typed.
+        ' An apostrophe in the location's, a picture's or attachment's name or a user field is stored as typed.
         Dim pics() As String = {Picture("a'"), Picture("b"), Picture("c")}
         Dim manual As String = Path.Combine(Path.GetTempPath(), "manual's" & Now.Ticks & ".txt")
         File.WriteAllText(manual, "manual")

@@ -32,7 +32,9 @@ Partial Public Class NewAsset
                     conn.ConnectionString = sConn
                     cmd.Connection = conn
                     cmd.CommandType = CommandType.Text
-                    cmd.CommandText = "select * from iconIndex where location like '%" & newNode.Text & "'"
+                    cmd.CommandText = "select * from iconIndex where location like ?"
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("?", "%" & newNode.Text)
                     da.SelectCommand = cmd
                     Try
                         ds.Tables.Add("iconIndex")
@@ -315,7 +317,9 @@ Partial Public Class NewAsset
                     cmd.CommandType = CommandType.Text
                     If My.Settings.viewby = "Location" Then
                         strNode = TextBox1.Text
-                        cmd.CommandText = "select * from assets where location like '%" & strNode & "' order by id desc"
+                        cmd.CommandText = "select * from assets where location like ? order by id desc"
+                        cmd.Parameters.Clear()
+                        cmd.Parameters.AddWithValue("?", "%" & strNode)
                     End If
                     If My.Settings.viewby = "Category" Then
                         strNode = cmbCategory.Text
