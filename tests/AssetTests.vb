@@ -77,6 +77,7 @@ Public Class AssetTests
         window.TabControl1.SelectedTab = window.TabPage2
         For Each box In {window.txtPurchaseprice, window.txtCosttoreplace, window.TextBox4}
             Dialogs.Messages.Clear()
+            Dialogs.Answering(Sub() box.Text &= ".") ' as a number starts, typed after what the box holds
             Dialogs.Answering(Sub() box.Text = "ten")
             Assert.Equal({"Please enter only numbers."}, Dialogs.Messages)
             Assert.Equal(" ", box.Text)
@@ -106,16 +107,20 @@ Public Class AssetTests
         Assert.True(Pump(Function() edit.Visible))
         Assert.Equal(CStr(id), edit.txtID.Text)
         edit.TabControl1.SelectedTab = edit.TabPage3
+        Dialogs.Messages.Clear()
         For Each cost In {"15", "5"}
             edit.Button2.PerformClick()
             Forms.addtoWorkbook.TextBox2.Text = "polish"
+            Dialogs.Answering(Sub() Forms.addtoWorkbook.TextBox3.Text = "-.") ' as a number starts
             Forms.addtoWorkbook.TextBox3.Text = cost
             Forms.addtoWorkbook.Button1.PerformClick()
         Next
         Assert.Contains("20", edit.lblTotal.Text)
         edit.DataGridView1.CurrentCell = edit.DataGridView1.Rows(0).Cells(0)
         edit.Button3.PerformClick()
+        Dialogs.Answering(Sub() Forms.editWorkbook.txtValue.Text = ".")
         Forms.editWorkbook.txtValue.Text = "25"
+        Assert.Empty(Dialogs.Messages)
         Forms.editWorkbook.Button1.PerformClick()
         Assert.Equal({"15", "25"}, Query("select cost from workbook where assetID = " & id & " order by cost").Select(Function(r) r(0)))
         Assert.Contains("40", edit.lblTotal.Text)

@@ -62,8 +62,9 @@ Partial Public Class NewAsset
         Else
             ' A single space is the value written back below. Setting Text raises this handler
             ' again, and this test keeps that second pass from showing the message twice. An
-            ' emptied box and a lone minus sign, as a negative number starts, pass as well.
-            If txtPurchaseprice.Text = " " OrElse txtPurchaseprice.Text = "" OrElse txtPurchaseprice.Text = "-" Then
+            ' emptied box, and a minus sign or decimal point that a number starts with (typed after
+            ' that space too), pass as well.
+            If {"", "-", ".", "-."}.Contains(txtPurchaseprice.Text.Trim()) Then
 
             Else
                 MsgBox("Please enter only numbers.")
@@ -80,7 +81,7 @@ Partial Public Class NewAsset
         If Double.TryParse(txtCosttoreplace.Text, i) = True Then
 
         Else
-            If txtCosttoreplace.Text = " " OrElse txtCosttoreplace.Text = "" OrElse txtCosttoreplace.Text = "-" Then
+            If {"", "-", ".", "-."}.Contains(txtCosttoreplace.Text.Trim()) Then
 
             Else
                 MsgBox("Please enter only numbers.")
@@ -97,7 +98,7 @@ Partial Public Class NewAsset
         If Double.TryParse(TextBox4.Text, i) = True Then
 
         Else
-            If TextBox4.Text = " " OrElse TextBox4.Text = "" OrElse TextBox4.Text = "-" Then
+            If {"", "-", ".", "-."}.Contains(TextBox4.Text.Trim()) Then
 
             Else
                 MsgBox("Please enter only numbers.")

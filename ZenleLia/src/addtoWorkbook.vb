@@ -173,7 +173,7 @@ Public Class addtoWorkbook
         Else
             ' Setting Text to " " below raises TextChanged again; this check stops a second
             ' message.
-            If TextBox3.Text = " " OrElse TextBox3.Text = "" OrElse TextBox3.Text = "-" Then
+            If {"", "-", ".", "-."}.Contains(TextBox3.Text.Trim()) Then
             Else
                 MsgBox("Please enter only numbers.")
                 TextBox3.Text = " "

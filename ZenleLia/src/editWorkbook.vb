@@ -187,7 +187,7 @@ Public Class editWorkbook
         If Double.TryParse(txtValue.Text, stData) Then
 
         Else
-            If txtValue.Text = " " OrElse txtValue.Text = "" OrElse txtValue.Text = "-" Then
+            If {"", "-", ".", "-."}.Contains(txtValue.Text.Trim()) Then
 
 
             Else
