@@ -225,6 +225,10 @@ Public Class OptionsTests
         Next
         Query("delete from users where username like '" & id & "%'")
         Assert.Equal({"backupall.zip"}, Directory.GetFiles(Path.Combine(root, "images")).Select(AddressOf Path.GetFileName))
+        ' A backup folder that can't be made (a file stands there) fails both backups, for their callers to show.
+        settings.backupdatabaselocation = Path.Combine(root, "images", "backupall.zip", "backup")
+        Assert.ThrowsAny(Of Exception)(Sub() ZipFiles(o))
+        Assert.ThrowsAny(Of Exception)(Sub() o.zipfolders())
     End Sub
 
     <Fact>

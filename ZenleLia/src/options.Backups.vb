@@ -509,10 +509,10 @@ Partial Public Class options
         myProcess.Close()
         Try
             ' The overwrite flag replaces the previous backup at the backup location. A failed
-            ' copy is ignored silently.
+            ' copy goes to the caller, which shows the error in place of "Database backed up!".
             My.Computer.FileSystem.CopyFile(My.Settings.imagesFolder & "\database.zip", My.Settings.backupdatabaselocation & "\database.zip", True)
         Catch ex As Exception
-
+            Throw
         End Try
 
         Try

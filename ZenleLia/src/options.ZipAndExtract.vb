@@ -403,7 +403,8 @@ Partial Public Class options
             My.Computer.FileSystem.CopyFile(My.Settings.imagesFolder & "\backupall.zip", My.Settings.backupdatabaselocation & "\backupall.zip", True)
 
         Catch ex As Exception
-
+            ' The caller shows the error in place of its "Backed Up!!!".
+            Throw
         End Try
         Try
             FileIO.FileSystem.DeleteFile(My.Settings.imagesFolder & "\notes.zip", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
