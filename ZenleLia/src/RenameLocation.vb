@@ -81,11 +81,6 @@ Partial Class RenameLocation
         Dim node = TextBox1.Text
         Dim cmdText As String
         Dim str As String = TextBox1.Text
-        Dim str1 As String = TextBox1.Text
-        ' str1 is the name without periods and apostrophes, e.g. "Moms Den" for "Mom's Den.". The
-        ' assets take the name as typed, as the icon row, the folder and the title do.
-        str1 = str1.Replace(".", "")
-        str1 = str1.Replace("'", "")
         Try
             ' Nothing is renamed where the folder can't be: a root node (Trash) has no parent
             ' folder, and the parent may already hold a folder of the new name.
