@@ -21,17 +21,14 @@ Friend Module Assets
         Dim name As ComboBox = all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox))
         name.Text = If(files.Length = 1, files(0), String.Join(" ", files.Select(Function(f) """" & f & """")))
         ' Mono's file view draws picture thumbnails on a thread that waits for this one while it holds a
-        ' lock that Open takes: that thread is stopped under its lock and let finish before Open.
-        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        ' lock that Open's own Stop takes: Stop runs first on another thread while the windows work, and
+        ' a thumbnail already begun is let finish.
         Dim view As Control = all.First(Function(c) c.GetType().Name = "MWFFileView")
-        Dim creator = view.GetType().GetField("thumbCreator", flags).GetValue(view)
+        Dim creator = view.GetType().GetField("thumbCreator", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(view)
         If creator IsNot Nothing Then
-            Dim lock = creator.GetType().GetField("lockobject", flags).GetValue(creator)
-            Pump(Function() Threading.Monitor.TryEnter(lock))
-            creator.GetType().GetField("stopped", flags).SetValue(creator, True)
-            Threading.Monitor.Exit(lock)
-            Dim settled As Date = Now.AddMilliseconds(500)
-            Pump(Function() Now > settled)
+            Dim stopping = Threading.Tasks.Task.Run(Sub() creator.GetType().GetMethod("Stop").Invoke(creator, Nothing))
+            Pump(Function() stopping.IsCompleted)
+            Pump(Function() False, 1)
         End If
         all.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "&Open").PerformClick()
     End Sub
